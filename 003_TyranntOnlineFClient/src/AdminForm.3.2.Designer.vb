@@ -1,0 +1,4 @@
+Partial Class adminForm
+    Inherits System.Windows.Forms.Form
+
+End Class
