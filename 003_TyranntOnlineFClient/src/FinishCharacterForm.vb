@@ -78,7 +78,7 @@ Public Class FinishCharacterForm
                 If (Not IsNothing(picBox)) Then
                     ' The icon path is relative to the current working directory, not the
                     ' executable.
-                    picBox.Image = Bitmap.FromFile(".\media\" & iconName)
+                    picBox.Image = Bitmap.FromFile("./media/" & iconName)
                 End If
                 ptr += 1
             Next
@@ -143,7 +143,7 @@ Public Class FinishCharacterForm
             _currentRace.LoadXML(e.Result)
             raceTextBox.Text = _currentRace.Name
             ' The portrait file name comes from the character, not from the race reply.
-            racePortraitPictureBox.Image = System.Drawing.Bitmap.FromFile(".\media\" & _char.RacePortraitName)
+            racePortraitPictureBox.Image = System.Drawing.Bitmap.FromFile("./media/" & _char.RacePortraitName)
         End If
     End Sub
 

@@ -154,6 +154,7 @@ Public Class mainForm
         Dim ncf As New NewCharacterForm
         ncf.Token = _token
         ncf.ShowDialog()
+        GetCharacters()
     End Sub
 
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click

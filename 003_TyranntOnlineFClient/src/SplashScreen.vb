@@ -135,7 +135,7 @@ Public NotInheritable Class SplashScreen
             Dim name As String = file.<name>.Value
             Dim size As Long = Long.Parse(file.<size>.Value)
             Dim hash As String = file.<hash>.Value
-            For Each newfile As XElement In newXml.Descendants("core").Descendants("file")
+            For Each newfile As XElement In newXml.Descendants("file")
                 If newfile.@name = name Then
                     exists = True
                     If newfile.@hash <> hash Then

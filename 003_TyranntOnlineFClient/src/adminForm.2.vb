@@ -61,7 +61,7 @@ Partial Public Class adminForm
         For Each dra In diar
             ' Every file in the folder is opened as an image. Image.FromFile throws on a file that
             ' is not a readable image, which stops the scan.
-            Dim newImg As Image = Image.FromFile(imagePath & "\" & dra.Name)
+            Dim newImg As Image = Image.FromFile(imagePath & "/" & dra.Name)
 
             ' Files are sorted only by exact pixel size: 322x358 race image, 82x95 portrait, 50x50
             ' item icon, 150x250 item image. Any other size is left out of every list.
@@ -308,7 +308,7 @@ Partial Public Class adminForm
         raceImagePictureBox.Load("./media/" & imageName)
     End Sub
 
-    Private Sub racePortrait1PictureBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub racePortrait1PictureBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles racePortrait1PictureBox.Click
         ' Portrait numbers are 1 to 6 and map to array slots 0 to 5 in MalePortrait and
         ' FemalePortrait.
         _currentPortrait = 1
@@ -330,7 +330,7 @@ Partial Public Class adminForm
         _currentPortrait = 5
         RefreshRaceDetails()
     End Sub
-    Private Sub racePortrait6PictureBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub racePortrait6PictureBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles racePortrait6PictureBox.Click
         _currentPortrait = 6
         RefreshRaceDetails()
     End Sub
@@ -364,7 +364,7 @@ Partial Public Class adminForm
         If portrait1 = "" Then
             racePortrait1PictureBox.Image = Nothing
         Else
-            racePortrait1PictureBox.Image = Image.FromFile(".\media\" & portrait1)
+            racePortrait1PictureBox.Image = Image.FromFile("./media/" & portrait1)
         End If
         ' The selected portrait gets a sunken border and the rest a flat one. Exactly one of the
         ' six shows as selected when _currentPortrait is 1 to 6.
@@ -378,7 +378,7 @@ Partial Public Class adminForm
         If portrait2 = "" Then
             racePortrait2PictureBox.Image = Nothing
         Else
-            racePortrait2PictureBox.Image = Image.FromFile(".\media\" & portrait2)
+            racePortrait2PictureBox.Image = Image.FromFile("./media/" & portrait2)
         End If
         If _currentPortrait = 2 Then
             racePortrait2PictureBox.BorderStyle = BorderStyle.Fixed3D
@@ -390,7 +390,7 @@ Partial Public Class adminForm
         If portrait3 = "" Then
             racePortrait3PictureBox.Image = Nothing
         Else
-            racePortrait3PictureBox.Image = Image.FromFile(".\media\" & portrait3)
+            racePortrait3PictureBox.Image = Image.FromFile("./media/" & portrait3)
         End If
         If _currentPortrait = 3 Then
             racePortrait3PictureBox.BorderStyle = BorderStyle.Fixed3D
@@ -402,7 +402,7 @@ Partial Public Class adminForm
         If portrait4 = "" Then
             racePortrait4PictureBox.Image = Nothing
         Else
-            racePortrait4PictureBox.Image = Image.FromFile(".\media\" & portrait4)
+            racePortrait4PictureBox.Image = Image.FromFile("./media/" & portrait4)
         End If
         If _currentPortrait = 4 Then
             racePortrait4PictureBox.BorderStyle = BorderStyle.Fixed3D
@@ -414,7 +414,7 @@ Partial Public Class adminForm
         If portrait5 = "" Then
             racePortrait5PictureBox.Image = Nothing
         Else
-            racePortrait5PictureBox.Image = Image.FromFile(".\media\" & portrait5)
+            racePortrait5PictureBox.Image = Image.FromFile("./media/" & portrait5)
         End If
         If _currentPortrait = 5 Then
             racePortrait5PictureBox.BorderStyle = BorderStyle.Fixed3D
@@ -426,7 +426,7 @@ Partial Public Class adminForm
         If portrait6 = "" Then
             racePortrait6PictureBox.Image = Nothing
         Else
-            racePortrait6PictureBox.Image = Image.FromFile(".\media\" & portrait6)
+            racePortrait6PictureBox.Image = Image.FromFile("./media/" & portrait6)
         End If
         If _currentPortrait = 6 Then
             racePortrait6PictureBox.BorderStyle = BorderStyle.Fixed3D
@@ -483,16 +483,16 @@ Partial Public Class adminForm
         _currentRace.Description = raceDescriptionTextBox.Text
         CheckValidRace()
     End Sub
-    Private Sub raceStrModNumberBox_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub raceStrModNumberBox_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles raceStrModNumberBox.ValueChanged
         ' Value is a Decimal and is narrowed on assignment to the modifier.
         _currentRace.StrengthModifier = raceStrModNumberBox.Value
         CheckValidRace()
     End Sub
-    Private Sub raceDexModNumBox_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub raceDexModNumBox_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles raceDexModNumBox.ValueChanged
         _currentRace.DexterityModifier = raceDexModNumBox.Value
         CheckValidRace()
     End Sub
-    Private Sub raceIntModNumBox_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub raceIntModNumBox_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles raceIntModNumBox.ValueChanged
         _currentRace.IntelligenceModifier = raceIntModNumBox.Value
         CheckValidRace()
     End Sub

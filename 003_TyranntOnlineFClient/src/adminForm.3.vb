@@ -133,7 +133,7 @@ Partial Public Class adminForm
 
     End Sub
 
-    Private Sub raceUpdateButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub raceUpdateButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles raceUpdateButton.Click
         raceDetailsGroupBox.Enabled = False
         statusToolStripLabel.Text = "Updating Race"
         CharClient.UpdateRaceAsync(_token, _currentRace.ToXElement.ToString)
@@ -151,13 +151,13 @@ Partial Public Class adminForm
 
     End Sub
 
-    Private Sub raceClearButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub raceClearButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles raceClearButton.Click
         _currentRace = New CharacterRace
 
         RefreshRaceDetails()
     End Sub
 
-    Private Sub DeleteRaceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeleteRaceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteRaceToolStripMenuItem.Click
         ' Reads SelectedItems(0) without a count check. The context menu's Opening handler cancels
         ' when nothing is selected, so this item is reachable only with a row selected.
         Dim strRaceId = racesListView.SelectedItems(0).Text
@@ -187,7 +187,7 @@ Partial Public Class adminForm
     ''' Cancelling when nothing is selected is what keeps the Delete handler from indexing an empty
     ''' selection.
     ''' </summary>
-    Private Sub racesContextMenuStrip_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub racesContextMenuStrip_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles racesContextMenuStrip.Opening
         If racesListView.SelectedItems.Count = 0 Then
             e.Cancel = True
         Else
@@ -200,12 +200,12 @@ Partial Public Class adminForm
 
 #Region "Skill handling"
 
-    Private Sub skillNameTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub skillNameTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles skillNameTextBox.TextChanged
         _currentSkill.Name = skillNameTextBox.Text
         CheckValidSkill()
     End Sub
 
-    Private Sub skillDescriptionTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub skillDescriptionTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles skillDescriptionTextBox.TextChanged
         _currentSkill.Description = skillDescriptionTextBox.Text
         CheckValidSkill()
     End Sub
@@ -301,7 +301,7 @@ Partial Public Class adminForm
         _loadingSkills = False
     End Sub
 
-    Private Sub newSkillButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub newSkillButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles newSkillButton.Click
         EnableSkillForm(False)
         statusToolStripLabel.Text = "Adding New Skill"
         CharClient.AddSkillAsync(_token, _currentSkill.Name, _currentSkill.Description)
@@ -322,7 +322,7 @@ Partial Public Class adminForm
         End If
     End Sub
 
-    Private Sub updateSkillButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub updateSkillButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles updateSkillButton.Click
         EnableSkillForm(False)
         statusToolStripLabel.Text = "Updating Skill"
         CharClient.UpdateSkillAsync(_token, _currentSkill.ID, _currentSkill.Name, _currentSkill.Description)
@@ -338,7 +338,7 @@ Partial Public Class adminForm
         LoadSkills()
     End Sub
 
-    Private Sub DeleteSkillToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeleteSkillToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteSkillToolStripMenuItem.Click
         Dim strSkillId = skillsListView.SelectedItems(0).SubItems(2).Text
         Dim skillId As Integer
 
@@ -364,7 +364,7 @@ Partial Public Class adminForm
     ''' Unlike races and items, a skill is filled from the list row itself with no service call. Row
     ''' text that is out of date with the server shows here unchanged.
     ''' </summary>
-    Private Sub skillsListView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub skillsListView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles skillsListView.SelectedIndexChanged
         If skillsListView.SelectedItems.Count > 0 Then
             Dim selectedItem As ListViewItem = skillsListView.SelectedItems(0)
             Dim strskillid As String = selectedItem.SubItems(2).Text
@@ -384,7 +384,7 @@ Partial Public Class adminForm
 
     End Sub
 
-    Private Sub skillsContextMenuStrip_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub skillsContextMenuStrip_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles skillsContextMenuStrip.Opening
         If skillsListView.SelectedItems.Count = 0 Then
             e.Cancel = True
         Else
@@ -529,17 +529,17 @@ Partial Public Class adminForm
 
     End Sub
 
-    Private Sub itemNameTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub itemNameTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles itemNameTextBox.TextChanged
         _currentItem.Name = itemNameTextBox.Text
         CheckValidItem()
     End Sub
 
-    Private Sub itemDescriptionTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub itemDescriptionTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles itemDescriptionTextBox.TextChanged
         _currentItem.Description = itemDescriptionTextBox.Text
         CheckValidItem()
     End Sub
 
-    Private Sub itemIconComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub itemIconComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles itemIconComboBox.SelectedIndexChanged
         _currentItem.IconImageName = itemIconComboBox.Text
         ' An empty selection clears the picture instead of trying to load the bare folder path.
         If _currentItem.IconImageName = "" Then
@@ -552,7 +552,7 @@ Partial Public Class adminForm
 
     End Sub
 
-    Private Sub itemImageComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub itemImageComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles itemImageComboBox.SelectedIndexChanged
         _currentItem.DescriptiveImageName = itemImageComboBox.Text
 
         If _currentItem.DescriptiveImageName = "" Then
@@ -568,7 +568,7 @@ Partial Public Class adminForm
     ''' RefreshItemDetails runs afterwards so the dice text boxes show the values the dialog
     ''' returned.
     ''' </summary>
-    Private Sub itemDamageDiceButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub itemDamageDiceButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles itemDamageDiceButton.Click
         ' The dialog's result is not checked, so whatever Dice holds when the dialog closes is
         ' copied back, however it was closed.
         Dim formDialog = New dlgDiceForumla
@@ -579,7 +579,7 @@ Partial Public Class adminForm
         RefreshItemDetails()
     End Sub
 
-    Private Sub itemHealingDiceButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub itemHealingDiceButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles itemHealingDiceButton.Click
         Dim formDialog = New dlgDiceForumla
         formDialog.Dice = _currentItem.HealDice
         formDialog.ShowDialog()
@@ -588,19 +588,19 @@ Partial Public Class adminForm
         RefreshItemDetails()
     End Sub
 
-    Private Sub itemDamageDiceTextBox_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub itemDamageDiceTextBox_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles itemDamageDiceTextBox.LostFocus
         ' The text is parsed into the existing dice object. RefreshItemDetails then writes
         ' ToString back into the box, so the box shows the parsed form of what was typed.
         _currentItem.DamageDice.FromString = itemDamageDiceTextBox.Text
         RefreshItemDetails()
     End Sub
 
-    Private Sub itemHealingDiceTextBox_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub itemHealingDiceTextBox_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles itemHealingDiceTextBox.LostFocus
         _currentItem.HealDice.FromString = itemHealingDiceTextBox.Text
         RefreshItemDetails()
     End Sub
 
-    Private Sub itemTypeComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub itemTypeComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles itemTypeComboBox.SelectedIndexChanged
         Dim intitemtypeid As Integer
         ' Text with no entry in the name-to-id table gives Nothing, and TryParse then fails, so
         ' ItemTypeID keeps its previous value.
@@ -611,7 +611,7 @@ Partial Public Class adminForm
         RefreshItemDetails()
     End Sub
 
-    Private Sub requiredSkillComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub requiredSkillComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles requiredSkillComboBox.SelectedIndexChanged
         Dim intskillid As Integer
         ' Same rule as the item type: an unknown skill name leaves RequiredSkillID unchanged.
         If Integer.TryParse(_skillValueTable(requiredSkillComboBox.Text), intskillid) Then
@@ -620,7 +620,7 @@ Partial Public Class adminForm
         RefreshItemDetails()
     End Sub
 
-    Private Sub chargesItemComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chargesItemComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chargesItemComboBox.SelectedIndexChanged
         Dim intitemid As Integer
         ' An unknown item name leaves ChargesItemID unchanged.
         If Integer.TryParse(_itemsValueTable(chargesItemComboBox.Text), intitemid) Then
@@ -629,14 +629,14 @@ Partial Public Class adminForm
         RefreshItemDetails()
     End Sub
 
-    Private Sub itemKeyNumberNumericBox_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub itemKeyNumberNumericBox_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemKeyNumberNumericBox.ValueChanged
         ' Convert.ToInt32 on a Decimal rounds to the nearest whole number and sends halves to the
         ' even one. For example 2.5 gives 2 and 3.5 gives 4.
         _currentItem.KeyNumber = Convert.ToInt32(itemKeyNumberNumericBox.Value)
         CheckValidItem()
     End Sub
 
-    Private Sub numChargesNumbericBox_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numChargesNumbericBox_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numChargesNumbericBox.ValueChanged
         _currentItem.NumberOfCharges = Convert.ToInt32(numChargesNumbericBox.Value)
         CheckValidItem()
 
@@ -647,7 +647,7 @@ Partial Public Class adminForm
         CheckValidItem()
     End Sub
 
-    Private Sub newItemButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub newItemButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles newItemButton.Click
         statusToolStripLabel.Text = "Adding Item"
         EnableItemForm(False)
         CharClient.AddItemAsync(_token, _currentItem.ToXElement.ToString)
@@ -664,7 +664,7 @@ Partial Public Class adminForm
         End If
     End Sub
 
-    Private Sub updateItemButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub updateItemButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles updateItemButton.Click
         EnableItemForm(False)
         statusToolStripLabel.Text = "Updating Item"
         CharClient.UpdateItemAsync(_token, _currentItem.ToXElement.ToString)
@@ -737,7 +737,7 @@ Partial Public Class adminForm
         End If
     End Sub
 
-    Private Sub itemsListView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub itemsListView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles itemsListView.SelectedIndexChanged
         If itemsListView.SelectedItems.Count > 0 Then
             Dim selectedItem As ListViewItem = itemsListView.SelectedItems(0)
             Dim stritemid As String = selectedItem.Text
@@ -790,7 +790,7 @@ Partial Public Class adminForm
         If Not _loadingClasses Then
             statusToolStripLabel.Text = "Getting Classes"
             EnableClassForm(False)
-            _loadingSkills = True
+            _loadingClasses = True
             CharClient.GetClassesAsync(_token)
 
 

@@ -15,7 +15,7 @@ Namespace TyranntOnlineCharacterService
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0")>  _
     Public Class TyranntCharacterServiceClient
-        Inherits System.ServiceModel.ClientBase(Of TyranntOnlineFClient.TyranntOnlineCharacterService.ITyranntCharacterService)
+        Inherits QueuedClientBase(Of TyranntOnlineFClient.TyranntOnlineCharacterService.ITyranntCharacterService)
         Implements TyranntOnlineFClient.TyranntOnlineCharacterService.ITyranntCharacterService
         
         ''' <summary>

@@ -12,7 +12,7 @@ Namespace TyranntOnlineUserService
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0")>  _
     Public Class TyranntUserServiceClient
-        Inherits System.ServiceModel.ClientBase(Of TyranntOnlineFClient.TyranntOnlineUserService.ITyranntUserService)
+        Inherits QueuedClientBase(Of TyranntOnlineFClient.TyranntOnlineUserService.ITyranntUserService)
         Implements TyranntOnlineFClient.TyranntOnlineUserService.ITyranntUserService
         
         ''' <summary>

@@ -7,7 +7,7 @@ Namespace TyranntWelcomeService
 <System.Diagnostics.DebuggerStepThroughAttribute(), _
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0")> _
 Public Class WelcomeClient
-    Inherits System.ServiceModel.ClientBase(Of TyranntOnlineFClient.TyranntWelcomeService.IWelcome)
+    Inherits QueuedClientBase(Of TyranntOnlineFClient.TyranntWelcomeService.IWelcome)
     Implements TyranntOnlineFClient.TyranntWelcomeService.IWelcome
 
     ''' <summary>

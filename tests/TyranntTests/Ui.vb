@@ -1,0 +1,104 @@
+Imports System.Threading
+Imports TyranntOnlineFClient.TyranntOnlineUserService
+Imports TyranntOnlineFClient.TyranntOnlineCharacterService
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives the program's forms as a user would, on the test's thread: a WinForms timer tries the
+''' current step on every tick, inside the forms' own modal loops, until it returns True.
+''' </summary>
+Public Module Ui
+    Public Const Seconds As Integer = 40
+
+    ''' <summary>
+    ''' Runs show, which shows a form modally, and returns how many steps were done. Past the time
+    ''' limit every open form is closed.
+    ''' </summary>
+    Public Function Run(ByVal show As Action, ByVal ParamArray steps() As Func(Of Boolean)) As Integer
+        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
+        Dim done As Integer = 0
+        Dim started As DateTime = Now
+        Dim ticker As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler ticker.Tick,
+            Sub()
+                If done < steps.Length AndAlso steps(done)() Then done += 1
+                If Now - started > TimeSpan.FromSeconds(Seconds) Then
+                    ticker.Stop()
+                    For Each f In Application.OpenForms.Cast(Of Form).ToList
+                        f.Close()
+                    Next
+                End If
+            End Sub
+        ticker.Start()
+        show()
+        ticker.Stop()
+        ticker.Dispose()
+        Return done
+    End Function
+
+    ''' <summary>
+    ''' Clicks after the current tick, so that a dialog the click opens runs its own loop.
+    ''' </summary>
+    Public Function Click(ByVal control As Control) As Boolean
+        SynchronizationContext.Current.Post(Sub(s) control.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty}), Nothing)
+        Return True
+    End Function
+
+    Public Function Find(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
+    End Function
+
+    ''' <summary>
+    ''' Runs action, closes the first dialog it shows and returns that dialog's title.
+    ''' </summary>
+    Public Function DismissDialog(ByVal action As Action) As String
+        Dim title As String = Nothing
+        Run(action, Function()
+                        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault
+                        If f Is Nothing Then Return False
+                        title = f.Text
+                        f.Close()
+                        Return True
+                    End Function)
+        Return title
+    End Function
+
+    Public Function Unique(ByVal prefix As String) As String
+        Return prefix & Guid.NewGuid.ToString("N").Substring(0, 8)
+    End Function
+End Module
+
+''' <summary>
+''' Accounts and data made through the server stand-in with the client's own proxies.
+''' </summary>
+Public Module Server
+    Public Function AdminToken() As String
+        Return Login("admin", "admin").TokenString
+    End Function
+
+    Public Function Login(ByVal username As String, ByVal password As String) As TokenType
+        Using client As New TyranntUserServiceClient
+            Return client.Login(New LoginType With {.Username = username, .Password = tools.EncryptPassword(password)})
+        End Using
+    End Function
+
+    Public Function Register(ByVal username As String) As TokenType
+        Using client As New TyranntUserServiceClient
+            Return client.Register(New RegisterType With {.Username = username, .UserAlias = username, .Password = tools.EncryptPassword("secret"), .Email = username & "@test.org"})
+        End Using
+    End Function
+
+    Public Function Characters() As TyranntCharacterServiceClient
+        Return New TyranntCharacterServiceClient
+    End Function
+
+    ''' <summary>
+    ''' The id of the element of list (a Get...s reply) whose name is name, or -1.
+    ''' </summary>
+    Public Function IdOf(ByVal list As String, ByVal name As String) As Integer
+        Dim found = XElement.Parse(list).Elements.FirstOrDefault(Function(x) x.<name>.Value = name)
+        If found Is Nothing Then Return -1
+        Return CInt(If(found.@id, found.@ID))
+    End Function
+End Module
