@@ -34,13 +34,16 @@ Public Module Ui
         show()
         ticker.Stop()
         ticker.Dispose()
+        ' Mono's blocking WCF calls wait on the thread's context (one that a new form installs, too),
+        ' so the test's own calls go without it.
+        SynchronizationContext.SetSynchronizationContext(Nothing)
         Return done
     End Function
 
     ''' <summary>
     ''' Clicks after the current tick, so that a dialog the click opens runs its own loop.
     ''' </summary>
-    Public Function Click(ByVal control As Control) As Boolean
+    Public Function Click(ByVal control As Object) As Boolean
         SynchronizationContext.Current.Post(Sub(s) control.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty}), Nothing)
         Return True
     End Function
