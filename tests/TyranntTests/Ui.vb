@@ -18,12 +18,17 @@ Public Module Ui
     Public Function Run(ByVal show As Action, ByVal ParamArray steps() As Func(Of Boolean)) As Integer
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
         Dim done As Integer = 0
+        Dim failure As Exception = Nothing
         Dim started As DateTime = Now
         Dim ticker As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler ticker.Tick,
             Sub()
-                If done < steps.Length AndAlso steps(done)() Then done += 1
-                If Now - started > TimeSpan.FromSeconds(Seconds) Then
+                Try
+                    If done < steps.Length AndAlso steps(done)() Then done += 1
+                Catch ex As Exception
+                    failure = ex
+                End Try
+                If failure IsNot Nothing Or Now - started > TimeSpan.FromSeconds(Seconds) Then
                     ticker.Stop()
                     For Each f In Application.OpenForms.Cast(Of Form).ToList
                         f.Close()
@@ -37,6 +42,7 @@ Public Module Ui
         ' Mono's blocking WCF calls wait on the thread's context (one that a new form installs, too),
         ' so the test's own calls go without it.
         SynchronizationContext.SetSynchronizationContext(Nothing)
+        If failure IsNot Nothing Then Throw New Exception("step " & (done + 1) & " failed", failure)
         Return done
     End Function
 
