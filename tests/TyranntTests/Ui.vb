@@ -54,6 +54,52 @@ Public Module Ui
         Return True
     End Function
 
+    ''' <summary>
+    ''' Clicks now, for a click that opens no dialog.
+    ''' </summary>
+    Public Function Press(ByVal control As Object) As Boolean
+        control.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Clicks the button of the open message box titled title.
+    ''' </summary>
+    Public Function Answer(ByVal title As String, ByVal button As String) As Boolean
+        Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = title)
+        If box Is Nothing Then Return False
+        Return Click(box.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = button))
+    End Function
+
+    ''' <summary>
+    ''' The first row of list whose column shows text, or Nothing.
+    ''' </summary>
+    Public Function Row(ByVal list As ListView, ByVal column As Integer, ByVal text As String) As ListViewItem
+        Return list.Items.Cast(Of ListViewItem).FirstOrDefault(Function(i) i.SubItems.Count > column AndAlso i.SubItems(column).Text = text)
+    End Function
+
+    ''' <summary>
+    ''' Selects the row and returns True; False while there is none or its list is disabled.
+    ''' </summary>
+    Public Function [Select](ByVal row As ListViewItem) As Boolean
+        If row Is Nothing OrElse Not row.ListView.Enabled Then Return False
+        row.ListView.SelectedItems.Clear()
+        row.Selected = True
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Asks the server on another thread: a blocking call on the forms' thread waits forever here.
+    ''' </summary>
+    Public Function Ask(Of T)(ByVal question As Func(Of T)) As T
+        Return Threading.Tasks.Task.Run(question).Result
+    End Function
+
+    Public Function Close(ByVal form As Form) As Boolean
+        form.Close()
+        Return True
+    End Function
+
     Public Function Find(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
     End Function

@@ -1,0 +1,209 @@
+Imports TyranntOnlineFClient
+
+Public Class AdminTests
+    Private Shared Function NewAdminForm() As adminForm
+        ' The token comes first: a new form installs the context that a blocking call waits on.
+        Dim token As String = Server.AdminToken()
+        Return New adminForm With {.TokenString = token, .AdminUsername = "admin"}
+    End Function
+
+    ''' <summary>
+    ''' Opens the Character Builder tab, which loads every list, at its page page.
+    ''' </summary>
+    Private Shared Function OpenBuilder(ByVal frm As adminForm, ByVal page As TabPage) As Boolean
+        frm.mainTabControl.SelectedTab = frm.characterBuilderTabPage
+        frm.charGenTabControl.SelectedTab = page
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub UsersTabChangesAnotherUsersGroupAndPasswordAndDeletesThem()
+        Dim name As String = Ui.Unique("user")
+        Server.Register(name)
+        Dim frm As adminForm = NewAdminForm()
+        Dim row = Function() Ui.Row(frm.usersListView, 1, name)
+        Dim userID As String = ""
+        Dim steps = Ui.Run(Sub() frm.ShowDialog(),
+            Function() Ui.Select(row()) AndAlso Ui.Click(frm.AdministratorToolStripMenuItem),
+            Function() row()?.SubItems(3).Text = "Admin" AndAlso Ui.Select(row()) AndAlso Ui.Click(frm.UserToolStripMenuItem),
+            Function() row()?.SubItems(3).Text = "User" AndAlso Ui.Select(row()) AndAlso Ui.Click(frm.NewPasswordToolStripMenuItem),
+            Function()
+                Dim dlg As NewPasswordForm = Ui.Find(Of NewPasswordForm)()
+                If dlg Is Nothing Then Return False
+                dlg.passwordTextBox.Text = "changed"
+                dlg.RepeatPasswordTextBox.Text = "changed"
+                Return Ui.Click(dlg.OK_Button)
+            End Function,
+            Function()
+                If Ui.Find(Of NewPasswordForm)() IsNot Nothing Then Return False
+                Assert.Equal(name, Ui.Ask(Function() Server.Login(name, "changed")).UserAlias)
+                userID = row().Text
+                Return Ui.Select(row()) AndAlso Ui.Click(frm.deleteUserContextMenuItem)
+            End Function,
+            Function() Ui.Answer("Delete User " & userID & " Confirmation", "Yes"),
+            Function() row() Is Nothing AndAlso frm.usersListView.Enabled AndAlso Ui.Close(frm))
+        Assert.Equal(7, steps)
+        Assert.Equal("[#]badlogin", Server.Login(name, "changed").TokenString)
+    End Sub
+
+    <Fact>
+    Public Sub RaceTabMakesChangesAndDeletesARace()
+        Dim name As String = Ui.Unique("Race")
+        Dim frm As adminForm = NewAdminForm()
+        Dim row = Function() Ui.Row(frm.racesListView, 1, name)
+        Dim steps = Ui.Run(Sub() frm.ShowDialog(),
+            Function() OpenBuilder(frm, frm.raceTabPage),
+            Function()
+                If Not frm.racesListView.Enabled Then Return False
+                frm.unknownRaceImageRadioButton.Checked = True
+                frm.raceImagesComboBox.SelectedItem = "csd.png"
+                frm.maleRaceImageComboBox.Checked = True
+                frm.raceImagesComboBox.SelectedItem = "race.png"
+                frm.femaleRaceImageComboBox.Checked = True
+                frm.raceImagesComboBox.SelectedIndex = -1
+                frm.raceImagesComboBox.SelectedItem = "race.png"
+                For Each sex In {frm.racePortraitMailRadioButton, frm.racePortraitFemailRadioButton}
+                    sex.Checked = True
+                    Dim boxes() As PictureBox = {frm.racePortrait1PictureBox, frm.racePortrait2PictureBox, frm.racePortrait3PictureBox,
+                                                 frm.racePortrait4PictureBox, frm.racePortrait5PictureBox, frm.racePortrait6PictureBox}
+                    For i As Integer = 0 To 5
+                        Ui.Press(boxes(i))
+                        frm.racePortraitsComboBox.SelectedIndex = -1
+                        frm.racePortraitsComboBox.SelectedItem = "portrait" & (i + 1) & ".png"
+                    Next
+                Next
+                frm.raceNameTextBox.Text = name
+                frm.raceDescriptionTextBox.Text = "new"
+                frm.raceStrModNumberBox.Value = 2
+                Return frm.newRaceButton.Enabled AndAlso Ui.Click(frm.newRaceButton)
+            End Function,
+            Function() Ui.Select(row()),
+            Function()
+                If frm.raceNameTextBox.Text <> name OrElse Not frm.raceUpdateButton.Enabled Then Return False
+                frm.raceDescriptionTextBox.Text = "changed"
+                Return Ui.Click(frm.raceUpdateButton)
+            End Function,
+            Function()
+                If Not frm.racesListView.Enabled Then Return False
+                Dim race As New CharacterRace
+                race.LoadXML(Ui.Ask(Function() Server.Characters.GetRace(Server.AdminToken(), CInt(row().Text))))
+                Assert.Equal("changed", race.Description)
+                Assert.Equal(2, race.StrengthModifier)
+                Assert.Equal("portrait6.png", race.FemalePortrait(5))
+                Return Ui.Select(row()) AndAlso Ui.Click(frm.DeleteRaceToolStripMenuItem)
+            End Function,
+            Function() frm.racesListView.Enabled AndAlso row() Is Nothing AndAlso Ui.Close(frm))
+        Assert.Equal(6, steps)
+    End Sub
+
+    <Fact>
+    Public Sub ItemSkillTabMakesAndChangesASkillAndAnItemWithItsDice()
+        Dim skill As String = Ui.Unique("Skill"), item As String = Ui.Unique("Item")
+        Dim frm As adminForm = NewAdminForm()
+        Dim skillRow = Function() Ui.Row(frm.skillsListView, 0, skill)
+        Dim itemRow = Function() Ui.Row(frm.itemsListView, 1, item)
+        Dim steps = Ui.Run(Sub() frm.ShowDialog(),
+            Function() OpenBuilder(frm, frm.itemSkillTabPage),
+            Function()
+                If Not frm.skillsListView.Enabled Or frm.itemTypeComboBox.Items.Count = 0 Then Return False
+                frm.skillNameTextBox.Text = skill
+                frm.skillDescriptionTextBox.Text = "new"
+                Return Ui.Click(frm.newSkillButton)
+            End Function,
+            Function()
+                If Not Ui.Select(skillRow()) Then Return False
+                frm.skillDescriptionTextBox.Text = "changed"
+                Return Ui.Click(frm.updateSkillButton)
+            End Function,
+            Function()
+                If skillRow()?.SubItems(1).Text <> "changed" OrElse Not frm.requiredSkillComboBox.Items.Contains(skill) Then Return False
+                frm.itemNameTextBox.Text = item
+                frm.itemDescriptionTextBox.Text = "new"
+                frm.itemTypeComboBox.SelectedIndex = 0
+                frm.requiredSkillComboBox.SelectedItem = skill
+                frm.itemIconComboBox.SelectedItem = "icon.png"
+                frm.itemImageComboBox.SelectedItem = "item.png"
+                frm.itemDefenceValueNumberBox.Value = 3
+                Return Ui.Click(frm.itemDamageDiceButton)
+            End Function,
+            Function()
+                Dim dice As dlgDiceForumla = Ui.Find(Of dlgDiceForumla)()
+                If dice Is Nothing Then Return False
+                dice.numDice.Value = 2
+                dice.numSides.Value = 6
+                dice.numModifier.Value = 1
+                Return Ui.Click(dice.OK_Button)
+            End Function,
+            Function() frm.itemDamageDiceTextBox.Text = "2d6+1" AndAlso frm.newItemButton.Enabled AndAlso Ui.Click(frm.newItemButton),
+            Function() Ui.Select(itemRow()),
+            Function()
+                If frm.itemNameTextBox.Text <> item OrElse Not frm.updateItemButton.Enabled Then Return False
+                frm.itemDescriptionTextBox.Text = "changed"
+                Return Ui.Click(frm.updateItemButton)
+            End Function,
+            Function()
+                If frm.statusToolStripLabel.Text <> "" Then Return False
+                Dim stored As New InventoryItem
+                stored.LoadXML(Ui.Ask(Function() Server.Characters.GetItem(Server.AdminToken(), CInt(itemRow().Text))))
+                If stored.Description <> "changed" Then Return False
+                Assert.Equal("2d6+1", stored.DamageDice.ToString)
+                Assert.Equal(CInt(skillRow().SubItems(2).Text), stored.RequiredSkillID)
+                Assert.Equal("icon.png", stored.IconImageName)
+                Return Ui.Close(frm)
+            End Function)
+        Assert.Equal(9, steps)
+    End Sub
+
+    <Fact>
+    Public Sub ClassTabMakesAndChangesAClassAndAGuild()
+        Dim tag As String = Ui.Unique("C")
+        WizardTests.SeedWorld(tag)
+        Dim className As String = tag & "Fighter", guildName As String = tag & "Order"
+        Dim frm As adminForm = NewAdminForm()
+        Dim classRow = Function() Ui.Row(frm.classesListView, 1, className)
+        Dim guildRow = Function() Ui.Row(frm.guildsListView, 1, guildName)
+        Dim steps = Ui.Run(Sub() frm.ShowDialog(),
+            Function() OpenBuilder(frm, frm.classTabPage),
+            Function()
+                If Not frm.classSkillComboBox.Items.Contains(tag & "Skill") OrElse Not frm.classInitialItemsComboBox.Items.Contains(tag & "Item") OrElse frm.guildInitialClassComboBox.Items.Count = 0 Then Return False
+                frm.classNameTextBox.Text = className
+                frm.classDescriptionTextBox.Text = "new"
+                frm.classMinStrNumberBox.Value = 10
+                frm.classSkillComboBox.Text = tag & "Skill"
+                Ui.Press(frm.addClassSkillButton)
+                frm.classInitialItemsComboBox.Text = tag & "Item"
+                Ui.Press(frm.classAddItemButton)
+                Return frm.newClassButton.Enabled AndAlso Ui.Click(frm.newClassButton)
+            End Function,
+            Function() Ui.Select(classRow()),
+            Function()
+                If frm.classNameTextBox.Text <> className OrElse Not frm.updateClassButton.Enabled Then Return False
+                Assert.Equal(tag & "Skill", frm.classInitialSkillsListView.Items(0).Text)
+                frm.classDescriptionTextBox.Text = "changed"
+                Return Ui.Click(frm.updateClassButton)
+            End Function,
+            Function()
+                If classRow()?.SubItems(2).Text <> "changed" OrElse Not frm.guildInitialClassComboBox.Items.Contains(className) Then Return False
+                frm.guildNameTextBox.Text = guildName
+                frm.guildDescriptionTextBox.Text = "new"
+                frm.guildInitialClassComboBox.SelectedItem = className
+                Return frm.newGuildButton.Enabled AndAlso Ui.Click(frm.newGuildButton)
+            End Function,
+            Function() Ui.Select(guildRow()),
+            Function()
+                If frm.guildNameTextBox.Text <> guildName OrElse Not frm.updateGuildButton.Enabled Then Return False
+                Assert.Equal(className, frm.guildInitialClassComboBox.Text)
+                frm.guildDescriptionTextBox.Text = "changed"
+                Return Ui.Click(frm.updateGuildButton)
+            End Function,
+            Function()
+                If guildRow() Is Nothing Then Return False
+                Dim guild As New CharacterGuild
+                guild.LoadXML(Ui.Ask(Function() Server.Characters.GetGuild(Server.AdminToken(), CInt(guildRow().Text))))
+                If guild.Description <> "changed" Then Return False
+                Assert.Equal(CInt(classRow().Text), guild.InitialClassID)
+                Return Ui.Close(frm)
+            End Function)
+        Assert.Equal(8, steps)
+    End Sub
+End Class
