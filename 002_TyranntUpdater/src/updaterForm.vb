@@ -118,7 +118,7 @@ Public Class updaterForm
         ' cancelling, then it shows "Finish".
         If exitButton.Text.ToLower = "finish" Then
             'Shell basic client exe and exit
-            Shell(".\TyranntOnlineFClient.exe", AppWinStyle.NormalFocus)
+            Shell("""" & Path.GetFullPath("TyranntOnlineFClient.exe") & """", AppWinStyle.NormalFocus)
             End
         Else
             ' This only raises CancellationPending. The worker stops at its next check, then

@@ -194,7 +194,7 @@ Public NotInheritable Class SplashScreen
                 Dim frm As New updaterForm(updaterFiles)
                 frm.ShowDialog()
             End If
-            Shell(".\TyranntUpdater.exe", AppWinStyle.NormalFocus)
+            Shell("""" & IO.Path.GetFullPath("TyranntUpdater.exe") & """", AppWinStyle.NormalFocus)
             End
         Else
             End

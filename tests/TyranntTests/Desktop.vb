@@ -40,7 +40,9 @@ Public Module Desktop
     End Sub
 
     Public Sub [Stop](ByVal p As Process)
-        If Not p.HasExited Then p.Kill()
-        p.WaitForExit()
+        Try
+            If Not p.HasExited Then p.Kill()
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
 End Module
