@@ -155,31 +155,13 @@ Namespace TyranntServer
         End Function
 
         Public Function AddRace(ByVal token As String, ByVal raceXML As String) As String Implements ITyranntCharacterService.AddRace
-            Return StoreRace(token, raceXML, True)
+            Return Store(token, raceXML, True, Races, "race", Function(r) r.RaceID, Sub(r, id) r.RaceID = id)
         End Function
 
         Public Function UpdateRace(ByVal token As String, ByVal raceXML As String) As String Implements ITyranntCharacterService.UpdateRace
-            Return StoreRace(token, raceXML, False)
+            Return Store(token, raceXML, False, Races, "race", Function(r) r.RaceID, Sub(r, id) r.RaceID = id)
         End Function
 
-        Private Function StoreRace(ByVal token As String, ByVal raceXML As String, ByVal isNew As Boolean) As String
-            SyncLock Lock
-                Dim check As String = CheckToken(token, True)
-                If check <> "" Then Return check
-                If Not IsXml(raceXML) Then Return Failed("bad race XML")
-                Dim race As New CharacterRace
-                race.LoadXML(raceXML)
-                If Not race.IsValid Then Return Failed("race incomplete")
-                If Races.Exists(Function(r) r.Name = race.Name And (isNew Or r.RaceID <> race.RaceID)) Then Return Failed("race name exists")
-                If isNew Then
-                    race.RaceID = NextID()
-                ElseIf Races.RemoveAll(Function(r) r.RaceID = race.RaceID) = 0 Then
-                    Return Failed("no such race")
-                End If
-                Races.Add(race)
-                Return ""
-            End SyncLock
-        End Function
 
         Public Function DeleteRace(ByVal token As String, ByVal raceID As Integer) As String Implements ITyranntCharacterService.DeleteRace
             Return Delete(token, Races, Function(r) r.RaceID = raceID, "race")
@@ -257,31 +239,13 @@ Namespace TyranntServer
         End Function
 
         Public Function AddItem(ByVal token As String, ByVal itemXML As String) As String Implements ITyranntCharacterService.AddItem
-            Return StoreItem(token, itemXML, True)
+            Return Store(token, itemXML, True, Items, "item", Function(i) i.ID, Sub(i, id) i.ID = id)
         End Function
 
         Public Function UpdateItem(ByVal token As String, ByVal itemXML As String) As String Implements ITyranntCharacterService.UpdateItem
-            Return StoreItem(token, itemXML, False)
+            Return Store(token, itemXML, False, Items, "item", Function(i) i.ID, Sub(i, id) i.ID = id)
         End Function
 
-        Private Function StoreItem(ByVal token As String, ByVal itemXML As String, ByVal isNew As Boolean) As String
-            SyncLock Lock
-                Dim check As String = CheckToken(token, True)
-                If check <> "" Then Return check
-                If Not IsXml(itemXML) Then Return Failed("bad item XML")
-                Dim item As New InventoryItem
-                item.LoadXML(itemXML)
-                If Not item.IsValid Then Return Failed("item incomplete")
-                If Items.Exists(Function(i) i.Name = item.Name And (isNew Or i.ID <> item.ID)) Then Return Failed("item name exists")
-                If isNew Then
-                    item.ID = NextID()
-                ElseIf Items.RemoveAll(Function(i) i.ID = item.ID) = 0 Then
-                    Return Failed("no such item")
-                End If
-                Items.Add(item)
-                Return ""
-            End SyncLock
-        End Function
 
         Public Function DeleteItem(ByVal token As String, ByVal itemID As Integer) As String Implements ITyranntCharacterService.DeleteItem
             Return Delete(token, Items, Function(i) i.ID = itemID, "item")
@@ -308,31 +272,13 @@ Namespace TyranntServer
         End Function
 
         Public Function AddClass(ByVal token As String, ByVal classXML As String) As String Implements ITyranntCharacterService.AddClass
-            Return StoreClass(token, classXML, True)
+            Return Store(token, classXML, True, Classes, "class", Function(k) k.ID, Sub(k, id) k.ID = id)
         End Function
 
         Public Function UpdateClass(ByVal token As String, ByVal classXML As String) As String Implements ITyranntCharacterService.UpdateClass
-            Return StoreClass(token, classXML, False)
+            Return Store(token, classXML, False, Classes, "class", Function(k) k.ID, Sub(k, id) k.ID = id)
         End Function
 
-        Private Function StoreClass(ByVal token As String, ByVal classXML As String, ByVal isNew As Boolean) As String
-            SyncLock Lock
-                Dim check As String = CheckToken(token, True)
-                If check <> "" Then Return check
-                If Not IsXml(classXML) Then Return Failed("bad class XML")
-                Dim newClass As New CharacterClass
-                newClass.LoadXML(classXML)
-                If Not newClass.IsValid Then Return Failed("class incomplete")
-                If Classes.Exists(Function(k) k.Name = newClass.Name And (isNew Or k.ID <> newClass.ID)) Then Return Failed("class name exists")
-                If isNew Then
-                    newClass.ID = NextID()
-                ElseIf Classes.RemoveAll(Function(k) k.ID = newClass.ID) = 0 Then
-                    Return Failed("no such class")
-                End If
-                Classes.Add(newClass)
-                Return ""
-            End SyncLock
-        End Function
 
         Public Function DeleteClass(ByVal token As String, ByVal classID As Integer) As String Implements ITyranntCharacterService.DeleteClass
             Return Delete(token, Classes, Function(k) k.ID = classID, "class")
@@ -359,37 +305,49 @@ Namespace TyranntServer
         End Function
 
         Public Function AddGuild(ByVal token As String, ByVal guildXML As String) As String Implements ITyranntCharacterService.AddGuild
-            Return StoreGuild(token, guildXML, True)
+            Return Store(token, guildXML, True, Guilds, "guild", Function(g) g.ID, Sub(g, id) g.ID = id, AddressOf GuildClassCheck)
         End Function
 
         Public Function UpdateGuild(ByVal token As String, ByVal guildXML As String) As String Implements ITyranntCharacterService.UpdateGuild
-            Return StoreGuild(token, guildXML, False)
+            Return Store(token, guildXML, False, Guilds, "guild", Function(g) g.ID, Sub(g, id) g.ID = id, AddressOf GuildClassCheck)
         End Function
 
-        Private Function StoreGuild(ByVal token As String, ByVal guildXML As String, ByVal isNew As Boolean) As String
-            SyncLock Lock
-                Dim check As String = CheckToken(token, True)
-                If check <> "" Then Return check
-                If Not IsXml(guildXML) Then Return Failed("bad guild XML")
-                Dim guild As New CharacterGuild
-                guild.LoadXML(guildXML)
-                If Not guild.IsValid Then Return Failed("guild incomplete")
-                If Not Classes.Exists(Function(k) k.ID = guild.InitialClassID) Then Return Failed("no such class")
-                If Guilds.Exists(Function(g) g.Name = guild.Name And (isNew Or g.ID <> guild.ID)) Then Return Failed("guild name exists")
-                If isNew Then
-                    guild.ID = NextID()
-                ElseIf Guilds.RemoveAll(Function(g) g.ID = guild.ID) = 0 Then
-                    Return Failed("no such guild")
-                End If
-                Guilds.Add(guild)
-                Return ""
-            End SyncLock
-        End Function
 
         Public Function DeleteGuild(ByVal token As String, ByVal guildID As Integer) As String Implements ITyranntCharacterService.DeleteGuild
             Return Delete(token, Guilds, Function(g) g.ID = guildID, "guild")
         End Function
 #End Region
+
+        Private Shared Function GuildClassCheck(ByVal guild As CharacterGuild) As String
+            If Not Classes.Exists(Function(k) k.ID = guild.InitialClassID) Then Return Failed("no such class")
+            Return ""
+        End Function
+
+        ''' <summary>
+        ''' Adds (isNew, with a new id) or replaces the race, item, class or guild that xml holds in
+        ''' its engine class's LoadXML form; its name must be free and the engine's IsValid hold.
+        ''' </summary>
+        Private Shared Function Store(Of T As New)(ByVal token As String, ByVal xml As String, ByVal isNew As Boolean, ByVal list As List(Of T), ByVal what As String,
+                                                  ByVal idOf As Func(Of T, Integer), ByVal setID As Action(Of T, Integer), Optional ByVal check As Func(Of T, String) = Nothing) As String
+            SyncLock Lock
+                Dim result As String = CheckToken(token, True)
+                If result <> "" Then Return result
+                If Not IsXml(xml) Then Return Failed("bad " & what & " XML")
+                Dim element As New T
+                CObj(element).LoadXML(xml)
+                If Not CObj(element).IsValid Then Return Failed(what & " incomplete")
+                If check IsNot Nothing Then result = check(element)
+                If result <> "" Then Return result
+                If list.Exists(Function(e) CObj(e).Name = CObj(element).Name And (isNew Or idOf(e) <> idOf(element))) Then Return Failed(what & " name exists")
+                If isNew Then
+                    setID(element, NextID())
+                ElseIf list.RemoveAll(Function(e) idOf(e) = idOf(element)) = 0 Then
+                    Return Failed("no such " & what)
+                End If
+                list.Add(element)
+                Return ""
+            End SyncLock
+        End Function
 
         Private Shared Function Delete(Of T)(ByVal token As String, ByVal list As List(Of T), ByVal match As Predicate(Of T), ByVal what As String) As String
             SyncLock Lock

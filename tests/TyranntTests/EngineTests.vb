@@ -133,3 +133,13 @@ Public Class XmlRoundTripTests
         Assert.Equal("portrait1.png", race.MalePortrait(0))
     End Sub
 End Class
+
+Public Class SkillTests
+    <Fact>
+    Public Sub SkillNeedsANameAndADescription()
+        Dim skill As New CharacterSkill With {.Name = "Swords"}
+        Assert.False(skill.IsValid)
+        skill.Description = "Fighting with swords"
+        Assert.True(skill.IsValid)
+    End Sub
+End Class
