@@ -202,8 +202,12 @@ Public Class AdminTests
                 guild.LoadXML(Ui.Ask(Function() Server.Characters.GetGuild(Server.AdminToken(), CInt(guildRow().Text))))
                 If guild.Description <> "changed" Then Return False
                 Assert.Equal(CInt(classRow().Text), guild.InitialClassID)
-                Return Ui.Close(frm)
-            End Function)
-        Assert.Equal(8, steps)
+                ' After the class loads, a new skill still reaches the class's skill list.
+                frm.skillNameTextBox.Text = tag & "Parry"
+                frm.skillDescriptionTextBox.Text = "A skill"
+                Return Ui.Click(frm.newSkillButton)
+            End Function,
+            Function() frm.classSkillComboBox.Items.Contains(tag & "Parry") AndAlso Ui.Close(frm))
+        Assert.Equal(9, steps)
     End Sub
 End Class
