@@ -145,13 +145,7 @@ Namespace TyranntServer
         End Function
 
         Public Function GetRace(ByVal token As String, ByVal raceID As Integer) As String Implements ITyranntCharacterService.GetRace
-            SyncLock Lock
-                Dim check As String = CheckToken(token, False)
-                If check <> "" Then Return check
-                Dim race As CharacterRace = Races.Find(Function(r) r.RaceID = raceID)
-                If race Is Nothing Then Return Failed("no such race")
-                Return race.ToXElement.ToString
-            End SyncLock
+            Return GetOne(token, Races, Function(r) r.RaceID = raceID, "race")
         End Function
 
         Public Function AddRace(ByVal token As String, ByVal raceXML As String) As String Implements ITyranntCharacterService.AddRace
@@ -161,7 +155,6 @@ Namespace TyranntServer
         Public Function UpdateRace(ByVal token As String, ByVal raceXML As String) As String Implements ITyranntCharacterService.UpdateRace
             Return Store(token, raceXML, False, Races, "race", Function(r) r.RaceID, Sub(r, id) r.RaceID = id)
         End Function
-
 
         Public Function DeleteRace(ByVal token As String, ByVal raceID As Integer) As String Implements ITyranntCharacterService.DeleteRace
             Return Delete(token, Races, Function(r) r.RaceID = raceID, "race")
@@ -220,13 +213,7 @@ Namespace TyranntServer
         End Function
 
         Public Function GetItem(ByVal token As String, ByVal itemID As Integer) As String Implements ITyranntCharacterService.GetItem
-            SyncLock Lock
-                Dim check As String = CheckToken(token, False)
-                If check <> "" Then Return check
-                Dim item As InventoryItem = Items.Find(Function(i) i.ID = itemID)
-                If item Is Nothing Then Return Failed("no such item")
-                Return item.ToXElement.ToString
-            End SyncLock
+            Return GetOne(token, Items, Function(i) i.ID = itemID, "item")
         End Function
 
         Public Function GetItemTypes(ByVal token As String) As String Implements ITyranntCharacterService.GetItemTypes
@@ -246,7 +233,6 @@ Namespace TyranntServer
             Return Store(token, itemXML, False, Items, "item", Function(i) i.ID, Sub(i, id) i.ID = id)
         End Function
 
-
         Public Function DeleteItem(ByVal token As String, ByVal itemID As Integer) As String Implements ITyranntCharacterService.DeleteItem
             Return Delete(token, Items, Function(i) i.ID = itemID, "item")
         End Function
@@ -262,13 +248,7 @@ Namespace TyranntServer
         End Function
 
         Public Function GetClass(ByVal token As String, ByVal classID As Integer) As String Implements ITyranntCharacterService.GetClass
-            SyncLock Lock
-                Dim check As String = CheckToken(token, False)
-                If check <> "" Then Return check
-                Dim found As CharacterClass = Classes.Find(Function(k) k.ID = classID)
-                If found Is Nothing Then Return Failed("no such class")
-                Return found.ToXElement.ToString
-            End SyncLock
+            Return GetOne(token, Classes, Function(k) k.ID = classID, "class")
         End Function
 
         Public Function AddClass(ByVal token As String, ByVal classXML As String) As String Implements ITyranntCharacterService.AddClass
@@ -278,7 +258,6 @@ Namespace TyranntServer
         Public Function UpdateClass(ByVal token As String, ByVal classXML As String) As String Implements ITyranntCharacterService.UpdateClass
             Return Store(token, classXML, False, Classes, "class", Function(k) k.ID, Sub(k, id) k.ID = id)
         End Function
-
 
         Public Function DeleteClass(ByVal token As String, ByVal classID As Integer) As String Implements ITyranntCharacterService.DeleteClass
             Return Delete(token, Classes, Function(k) k.ID = classID, "class")
@@ -295,13 +274,7 @@ Namespace TyranntServer
         End Function
 
         Public Function GetGuild(ByVal token As String, ByVal guildID As Integer) As String Implements ITyranntCharacterService.GetGuild
-            SyncLock Lock
-                Dim check As String = CheckToken(token, False)
-                If check <> "" Then Return check
-                Dim guild As CharacterGuild = Guilds.Find(Function(g) g.ID = guildID)
-                If guild Is Nothing Then Return Failed("no such guild")
-                Return guild.ToXElement.ToString
-            End SyncLock
+            Return GetOne(token, Guilds, Function(g) g.ID = guildID, "guild")
         End Function
 
         Public Function AddGuild(ByVal token As String, ByVal guildXML As String) As String Implements ITyranntCharacterService.AddGuild
@@ -312,7 +285,6 @@ Namespace TyranntServer
             Return Store(token, guildXML, False, Guilds, "guild", Function(g) g.ID, Sub(g, id) g.ID = id, AddressOf GuildClassCheck)
         End Function
 
-
         Public Function DeleteGuild(ByVal token As String, ByVal guildID As Integer) As String Implements ITyranntCharacterService.DeleteGuild
             Return Delete(token, Guilds, Function(g) g.ID = guildID, "guild")
         End Function
@@ -321,6 +293,19 @@ Namespace TyranntServer
         Private Shared Function GuildClassCheck(ByVal guild As CharacterGuild) As String
             If Not Classes.Exists(Function(k) k.ID = guild.InitialClassID) Then Return Failed("no such class")
             Return ""
+        End Function
+
+        ''' <summary>
+        ''' The race, item, class or guild that match finds, in its engine class's ToXElement form.
+        ''' </summary>
+        Private Shared Function GetOne(Of T)(ByVal token As String, ByVal list As List(Of T), ByVal match As Predicate(Of T), ByVal what As String) As String
+            SyncLock Lock
+                Dim check As String = CheckToken(token, False)
+                If check <> "" Then Return check
+                Dim found As Object = list.Find(match)
+                If found Is Nothing Then Return Failed("no such " & what)
+                Return found.ToXElement.ToString
+            End SyncLock
         End Function
 
         ''' <summary>
