@@ -124,11 +124,12 @@ Public Class diceRoll
         If tempString1.Contains("-") Then
           tempString2 = "-"
         End If
-        ' With no sign, the previous Modifier is kept.
+        ' With no sign there is no modifier, as ToString writes none for 0.
         If tempString2 = "" Then
           If IsNumeric(tempString1) Then
             NumberOfSidesPerDice = CInt(Val(tempString1))
           End If
+          Modifier = 0
         Else
           tempString3 = Trim(tools.Field(tempString1, CChar(tempString2), 1))
           If IsNumeric(tempString3) Then

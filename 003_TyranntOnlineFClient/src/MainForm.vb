@@ -150,6 +150,10 @@ Public Class mainForm
         logoutToolStripButton.Enabled = False
     End Sub
 
+    Private Sub refreshSocialToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles refreshSocialToolStripButton.Click
+        GetUsers()
+    End Sub
+
     Private Sub newCharacterToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newCharacterToolStripButton.Click
         Dim ncf As New NewCharacterForm
         ncf.Token = _token

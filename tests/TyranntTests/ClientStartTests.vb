@@ -58,15 +58,18 @@ Public Class ClientStartTests
     End Sub
 
     <Fact>
-    Public Sub MainFormListsThePlayerAndCharactersDeletesOneAndLogsOut()
+    Public Sub MainFormListsThePlayerRefreshesUsersDeletesACharacterAndLogsOut()
         Dim name As String = Ui.Unique("main")
         Dim token As String = Server.Register(name).TokenString
         Dim charName As String = Ui.Unique("Hero")
         Server.Characters.NewCharacter(token, charName)
         Dim frm As New mainForm
         frm.SetDetails(token, name, 2)
-        Assert.Equal(4, Ui.Run(Sub() frm.ShowDialog(),
+        Dim other As String = Ui.Unique("late")
+        Assert.Equal(6, Ui.Run(Sub() frm.ShowDialog(),
                                Function() frm.usersListView.Items.Cast(Of ListViewItem).Any(Function(i) i.Text = name),
+                               Function() Ui.Ask(Function() Server.Register(other)) IsNot Nothing AndAlso Ui.Press(frm.refreshSocialToolStripButton),
+                               Function() frm.usersListView.Items.Cast(Of ListViewItem).Any(Function(i) i.Text = other),
                                Function()
                                    Dim row = frm.charactersListView.Items.Cast(Of ListViewItem).FirstOrDefault(Function(i) i.Text = charName)
                                    If row Is Nothing OrElse Not frm.charactersListView.Enabled Then Return False

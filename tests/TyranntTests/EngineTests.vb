@@ -14,6 +14,14 @@ Public Class DiceTests
     End Sub
 
     <Fact>
+    Public Sub DiceWithoutASignDropTheOldModifier()
+        Dim dice As New diceRoll
+        dice.FromString = "1d6+1"
+        dice.FromString = "2d4"
+        Assert.Equal("2d4", dice.ToString)
+    End Sub
+
+    <Fact>
     Public Sub NegativeModifierAndPlainNumberAndDiceRules()
         Dim dice As New diceRoll
         dice.FromString = "1d8-1"
