@@ -25,9 +25,11 @@ Public Class Nabaztag
 
 
     Public Sub SendMessage(ByVal Title As String, ByVal Message As String, ByVal Voice As VoicesEnum)
-        ' build request from template
-        Dim destinationURL As String = String.Format(_urlTemplate, Title, Message, Voice.ToString().Replace("_"c, "-"c))
+        ' build request from template; title and message are escaped so "&" or "#" stay in their own values
+        Dim destinationURL As String = String.Format(_urlTemplate, Uri.EscapeDataString(Title), Uri.EscapeDataString(Message), Voice.ToString().Replace("_"c, "-"c))
         Dim targetURL As New Uri(destinationURL)
+        ' A WebClient runs one request at a time, so a message sent while one is pending gets its own
+        If _client.IsBusy Then _client = New WebClient
         _client.DownloadDataAsync(targetURL)
     End Sub
 

@@ -68,6 +68,7 @@ Public Class updaterForm
                     bw.Write(CType(b, Byte))
                 Loop
                 fs.Close()
+                strm.Close()
 
                 Worker.ReportProgress(0, gf.Size.ToString + Chr(254) + "Downloading " + gf.Filename)
             End If
@@ -110,6 +111,11 @@ Public Class updaterForm
     Private Sub Worker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles Worker.RunWorkerCompleted
         ' cancelled is set only by the Cancel button. End terminates the whole process.
         If cancelled = True Then End
+        ' A download that threw is reported, and the client is not started on an incomplete update.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Update Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End
+        End If
         exitButton.Text = "Finish"
     End Sub
 

@@ -39,11 +39,15 @@ Partial Public Class adminForm
         Dim d As DirectoryInfo
         Dim mediaPath As String = "./media"
         d = New DirectoryInfo(mediaPath)
-        ' Every file in the folder is opened as an image, so the folder is expected to hold only
-        ' image files. Image.FromFile throws on anything it cannot decode.
+        ' Every file in the folder is opened as an image. A file that Image.FromFile cannot
+        ' decode (it throws OutOfMemoryException) is skipped.
         For Each fi As FileInfo In d.GetFiles("*")
             Dim img As Image
-            img = Image.FromFile(mediaPath & "\" & fi.Name)
+            Try
+                img = Image.FromFile(mediaPath & "\" & fi.Name)
+            Catch ex As OutOfMemoryException
+                Continue For
+            End Try
                 ' Files are sorted into lists only by exact pixel size: 322x358 goes to race
                 ' images, 82x95 to portraits, 50x50 to item icons and 150x250 to item images.
                 ' Files of any other size are left out of every list.
@@ -56,6 +60,8 @@ Partial Public Class adminForm
             ElseIf (img.Width = 150 And img.Height = 250) Then
                 itemImageComboBox.Items.Add(fi.Name)
             End If
+            ' Only the name is kept, so the image is released and its file unlocked.
+            img.Dispose()
         Next
 
     End Sub
@@ -83,13 +89,22 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub UserClient_ChangeUserGroupCompleted(ByVal sender As Object, ByVal e As TyranntOnlineUserService.ChangeUserGroupCompletedEventArgs) Handles UserClient.ChangeUserGroupCompleted
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Change User Group - Error From Server [DEBUG]", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Change User Group - Error From Server [DEBUG]", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         GetUsers()
     End Sub
 
     Private Sub UserClient_GetUsersCompleted(ByVal sender As System.Object, ByVal e As TyranntOnlineUserService.GetUsersCompletedEventArgs) Handles UserClient.GetUsersCompleted
+
+        ' A failed call is shown, and the flag cleared so that users can be fetched again.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Get Users Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            statusToolStripLabel.Text = ""
+            usersListView.Enabled = True
+            _loadingUsers = False
+            Return
+        End If
 
         ' The reply is XML. Each user element carries an id attribute and name, alias, group and
         ' email children, and these become the list columns in that order.
@@ -176,14 +191,17 @@ Partial Public Class adminForm
 
     Private Sub UserClient_RemoveUserCompleted(ByVal sender As Object, ByVal e As TyranntOnlineUserService.RemoveUserCompletedEventArgs) Handles UserClient.RemoveUserCompleted
         ' An empty result means success. Any other text is the server's error message.
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "RemoveUser - Error From Server [DEBUG]", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "RemoveUser - Error From Server [DEBUG]", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ' The account is still there, so the form stays open.
+            _deleteMe = False
         End If
 
         ' The server's answer is awaited before closing, so the form closes only after a
-        ' self-deletion request has completed.
+        ' self-deletion request has succeeded, and no reload is started for it.
         If _deleteMe = True Then
             Me.Close()
+            Return
         End If
 
         GetUsers()
@@ -468,8 +486,8 @@ Partial Public Class adminForm
 
     Private Sub CharClient_AddRaceCompleted(ByVal sender As Object, ByVal e As TyranntOnlineCharacterService.AddRaceCompletedEventArgs) Handles CharClient.AddRaceCompleted
         ' An empty result means the race was added. Any other text is shown as the error.
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Add Race Failed")
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Add Race Failed")
         End If
         newRaceButton.Enabled = True
         statusToolStripLabel.Text = ""
@@ -507,8 +525,8 @@ Partial Public Class adminForm
         raceDetailsGroupBox.Enabled = True
         ' The server marks a failed lookup with "[#]" in the reply. Any other reply is loaded as
         ' race XML.
-        If e.Result.Contains("[#]") Then
-            MessageBox.Show(e.Result, "Failed to get Race", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Race", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             _currentRace.LoadXML(e.Result)
             RefreshRaceDetails()

@@ -35,7 +35,9 @@ Public Class FinishCharacterForm
     End Sub
 
     Private Sub _client_GetCharacterItemsCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GetCharacterItemsCompletedEventArgs) Handles _client.GetCharacterItemsCompleted
-        If e.Result.Contains("[#]") Then
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Get Items Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf e.Result.Contains("[#]") Then
             If e.Result.StartsWith("[#]failed") Then
                 MessageBox.Show(e.Result, "Get Items Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
@@ -86,7 +88,9 @@ Public Class FinishCharacterForm
     End Sub
 
     Private Sub _client_GetCharacterSkillsCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GetCharacterSkillsCompletedEventArgs) Handles _client.GetCharacterSkillsCompleted
-        If e.Result.Contains("[#]") Then
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Get Skills Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf e.Result.Contains("[#]") Then
             If e.Result.StartsWith("[#]failed") Then
                 MessageBox.Show(e.Result, "Get Skills Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
@@ -107,7 +111,9 @@ Public Class FinishCharacterForm
     End Sub
 
     Private Sub _client_GetClassCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GetClassCompletedEventArgs) Handles _client.GetClassCompleted
-        If e.Result.Contains("[#]") Then
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Get Class Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf e.Result.Contains("[#]") Then
             If e.Result.StartsWith("[#]failed") Then
                 MessageBox.Show(e.Result, "Get Class Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
@@ -120,7 +126,9 @@ Public Class FinishCharacterForm
     End Sub
 
     Private Sub _client_GetGuildCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GetGuildCompletedEventArgs) Handles _client.GetGuildCompleted
-        If e.Result.Contains("[#]") Then
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Get Guild Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf e.Result.Contains("[#]") Then
             If e.Result.StartsWith("[#]failed") Then
                 MessageBox.Show(e.Result, "Get Guild Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
@@ -133,7 +141,9 @@ Public Class FinishCharacterForm
     End Sub
 
     Private Sub _client_GetRaceCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GetRaceCompletedEventArgs) Handles _client.GetRaceCompleted
-        If e.Result.Contains("[#]") Then
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Get Race Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf e.Result.Contains("[#]") Then
             If e.Result.StartsWith("[#]failed") Then
                 MessageBox.Show(e.Result, "Get Race Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
@@ -175,9 +185,13 @@ Public Class FinishCharacterForm
     End Sub
 
     Private Sub _client_GenerateStatsCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GenerateStatsCompletedEventArgs) Handles _client.GenerateStatsCompleted
-        ' A result containing "[#]" anywhere is treated as a message, not XML; only text starting
-        ' with "[#]failed" is shown as an error. On either message the roll button stays disabled.
-        If e.Result.Contains("[#]") Then
+        ' A failed call is shown and Roll is enabled again to retry. A result containing "[#]"
+        ' anywhere is treated as a message, not XML; only text starting with "[#]failed" is shown as
+        ' an error. On either message the roll button stays disabled.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Generate Stats Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            rollButton.Enabled = True
+        ElseIf e.Result.Contains("[#]") Then
             If e.Result.StartsWith("[#]failed") Then
                 MessageBox.Show(e.Result, "Generate Stats Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
@@ -209,7 +223,9 @@ Public Class FinishCharacterForm
 
     Private Sub _client_DeleteCharacterCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.DeleteCharacterCompletedEventArgs) Handles _client.DeleteCharacterCompleted
         ' An empty result means the delete succeeded; the form closes either way.
-        If e.Result <> "" Then
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Delete Character Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf e.Result <> "" Then
             MessageBox.Show(e.Result, "Delete Character Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         Me.Close()

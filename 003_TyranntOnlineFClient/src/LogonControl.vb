@@ -52,8 +52,13 @@ Public Class LogonControl
     End Sub
 
     Private Sub _client_LoginCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineUserService.LoginCompletedEventArgs) Handles _client.LoginCompleted
-        _token = e.Result
         EnableForm(True)
+        ' A call that failed has no result: its message shows in the title, as an error code does.
+        If e.Error IsNot Nothing Then
+            Me.Text = e.Error.Message
+            Return
+        End If
+        _token = e.Result
         ' A TokenString beginning with "[#]" is the service's error code; the dialog stays open.
         If _token.TokenString.StartsWith("[#]") Then
             Me.Text = _token.TokenString

@@ -33,9 +33,11 @@ Public Class mainForm
         End If
     End Sub
     Private Sub _client_LogoutCompleted(ByVal sender As Object, ByVal e As TyranntOnlineUserService.LogoutCompletedEventArgs) Handles _userClient.LogoutCompleted
-        ' A non-empty result is an error text; the session is cleared and the form closed either
-        ' way.
-        If e.Result <> "" Then
+        ' A failed call or a non-empty result is an error; the session is cleared and the form
+        ' closed either way.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Debug Information - Logout Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf e.Result <> "" Then
             MessageBox.Show(e.Result, "Debug Information - Logout Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         _token = ""
@@ -54,6 +56,11 @@ Public Class mainForm
     End Sub
 
     Private Sub _client_GetUsersCompleted(ByVal sender As Object, ByVal e As TyranntOnlineUserService.GetUsersCompletedEventArgs) Handles _userClient.GetUsersCompleted
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Get Users Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            statusToolStripLabel.Text = ""
+            Return
+        End If
         Dim tr As New StringReader(e.Result)
         _usersXML = XElement.Load(tr)
         SetupUserHeadings()
@@ -97,9 +104,11 @@ Public Class mainForm
     End Sub
 
     Private Sub _charClient_GetCharactersCompleted(ByVal sender As Object, ByVal e As TyranntOnlineCharacterService.GetCharactersCompletedEventArgs) Handles _charClient.GetCharactersCompleted
-        ' A reply containing "[#]" is an error message rather than XML, so it is shown as is and
-        ' the list stays disabled.
-        If e.Result.Contains("[#]") Then
+        ' A failed call or a reply containing "[#]", an error message rather than XML, is shown
+        ' and the list stays disabled.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Get Characters Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf e.Result.Contains("[#]") Then
             MessageBox.Show(e.Result, "Get Characters Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             charactersListView.Enabled = True
@@ -138,6 +147,14 @@ Public Class mainForm
         usersListView.Columns.Clear()
         usersListView.Items.Clear()
 
+        ' An admin's rows hold id, name, alias, group and email, each in its own column.
+        If _userGroup = 1 Then
+            For Each heading As String In {"User ID", "Login Name", "Alias Name", "User Group", "Email Address"}
+                usersListView.Columns.Add(heading, 100)
+            Next
+            Return
+        End If
+
         ch = New ColumnHeader
         ch.Text = "Online Users"
         ch.Width = 100
@@ -170,8 +187,10 @@ Public Class mainForm
     End Sub
 
     Private Sub _charClient_DeleteCharacterCompleted(ByVal sender As Object, ByVal e As TyranntOnlineCharacterService.DeleteCharacterCompletedEventArgs) Handles _charClient.DeleteCharacterCompleted
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Delete Character Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Delete Character Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ' The list was disabled for the delete; nothing changed, so it is usable again.
+            charactersListView.Enabled = True
 
         Else
             ' The list stays disabled from the delete until this reload completes and re-enables

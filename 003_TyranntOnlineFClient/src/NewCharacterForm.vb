@@ -36,7 +36,9 @@ Public Class NewCharacterForm
     Private Sub _client_NewCharacterCompleted(ByVal sender As System.Object, ByVal e As TyranntOnlineCharacterService.NewCharacterCompletedEventArgs) Handles _client.NewCharacterCompleted
         ' A reply holding the "[#]" marker is a control response. Any other reply is the new
         ' character's XML, which is passed on to the race step.
-        If e.Result.Contains("[#]") Then
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "New Character Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf e.Result.Contains("[#]") Then
             'if the response starts with "failed"
             If e.Result.StartsWith("[#]failed") Then
                 'Report the failure

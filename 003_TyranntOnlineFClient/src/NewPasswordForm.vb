@@ -47,8 +47,8 @@ Public Class NewPasswordForm
 
     Private Sub _client_ChangePasswordCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineUserService.ChangePasswordCompletedEventArgs) Handles _client.ChangePasswordCompleted
         ' An empty result means success; any other text is the server's error message.
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Change Password Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Change Password Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             EnableForm(True)
         Else
             Me.DialogResult = Windows.Forms.DialogResult.OK

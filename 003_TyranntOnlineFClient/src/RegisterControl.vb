@@ -86,7 +86,13 @@ Public Class RegisterControl
     End Sub
 
     Private Sub _client_RegisterCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineUserService.RegisterCompletedEventArgs) Handles _client.RegisterCompleted
-        ' Overwritten even on error, so the properties below only hold real session details when
+        ' A call that failed has no result; the user can try again.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Fatal Logon Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            EnableForm(True)
+            Return
+        End If
+        ' Overwritten on an error reply, so the properties below only hold real session details when
         ' the dialog returned OK.
         _token = e.Result
         ' A TokenString beginning with "[#]" is an error code from the service; anything else is a

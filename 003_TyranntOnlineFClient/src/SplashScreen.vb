@@ -90,6 +90,12 @@ Public NotInheritable Class SplashScreen
         Loop
     End Sub
     Private Sub _client_HelloCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntWelcomeService.HelloCompletedEventArgs) Handles _client.HelloCompleted
+        ' A handshake that failed on its way is as fatal as one that could not be sent.
+        If e.Error IsNot Nothing Then
+            Dim frm As New ErrorDlg
+            frm.ShowDialog(e.Error.Message, "Fatal Error trying to handshake with server")
+            End
+        End If
         If e.Result.Message.Contains("[#]") Then
             ' fatal error,
             MessageBox.Show(e.Result.Message, "Fatal Handshaking Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

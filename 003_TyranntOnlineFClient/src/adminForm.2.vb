@@ -59,9 +59,14 @@ Partial Public Class adminForm
         Dim diar As IO.FileInfo() = di.GetFiles("*")
         Dim dra As IO.FileInfo
         For Each dra In diar
-            ' Every file in the folder is opened as an image. Image.FromFile throws on a file that
-            ' is not a readable image, which stops the scan.
-            Dim newImg As Image = Image.FromFile(imagePath & "/" & dra.Name)
+            ' Every file in the folder is opened as an image. A file that is not a readable image,
+            ' on which Image.FromFile throws OutOfMemoryException, is skipped.
+            Dim newImg As Image
+            Try
+                newImg = Image.FromFile(imagePath & "/" & dra.Name)
+            Catch ex As OutOfMemoryException
+                Continue For
+            End Try
 
             ' Files are sorted only by exact pixel size: 322x358 race image, 82x95 portrait, 50x50
             ' item icon, 150x250 item image. Any other size is left out of every list.
@@ -74,6 +79,8 @@ Partial Public Class adminForm
             ElseIf newImg.Width = 150 And newImg.Height = 250 Then
                 itemImageComboBox.Items.Add(dra.Name)
             End If
+            ' Only the name is kept, so the image is released and its file unlocked.
+            newImg.Dispose()
         Next
     End Sub
 
@@ -109,15 +116,23 @@ Partial Public Class adminForm
 
 #Region "UserClient"
     Private Sub UserClient_ChangeUserGroupCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineUserService.ChangeUserGroupCompletedEventArgs) Handles UserClient.ChangeUserGroupCompleted
-        ' An empty result means success; any other text is the server's error message. The list is
+        ' An empty result means success; a failed call or any other text is an error. The list is
         ' refetched either way so it shows the server's current state.
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Change User Group - Error From Server [DEBUG]", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Change User Group - Error From Server [DEBUG]", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
         GetUsers()
     End Sub
     Private Sub UserClient_GetUsersCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineUserService.GetUsersCompletedEventArgs) Handles UserClient.GetUsersCompleted
+        ' A failed call is shown, and the flag is cleared so that the next GetUsers can try again.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Get Users Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            statusToolStripLabel.Text = ""
+            usersListView.Enabled = True
+            _loadingUsers = False
+            Return
+        End If
         Dim stringReader As New System.IO.StringReader(e.Result)
 
         Dim users As IEnumerable(Of XElement)
@@ -186,6 +201,9 @@ Partial Public Class adminForm
                 AdministratorToolStripMenuItem.Visible = True
                 UserToolStripMenuItem.Visible = False
                 deleteUserContextMenuItem.Visible = True
+                ' Shown again after an admin row hid them.
+                NewPasswordToolStripMenuItem.Visible = True
+                UserGroupToolStripMenuItem.Visible = True
             End If
         Else
             e.Cancel = True
@@ -261,14 +279,16 @@ Partial Public Class adminForm
         UserClient.ChangeUserGroupAsync(_token, userID, userGroup)
     End Sub
     Private Sub UserClient_RemoveUserCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineUserService.RemoveUserCompletedEventArgs) Handles UserClient.RemoveUserCompleted
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "RemoveUser - Error From Server [DEBUG]", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ' A failed delete leaves the account, so the form stays open even for the admin's own.
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "RemoveUser - Error From Server [DEBUG]", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            _deleteMe = False
         End If
 
         ' If the current admin has deleted themselves, close
         If _deleteMe = True Then
-            ' GetUsers below still runs after Close, so a reply can arrive for a closing form.
             Me.Close()
+            Return
         End If
 
         GetUsers()

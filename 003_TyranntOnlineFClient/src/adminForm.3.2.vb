@@ -15,12 +15,20 @@ Partial Public Class adminForm
 
 #Region "Races Page"
     Private Sub CharClient_GetRacesCompleted(ByVal sender As Object, ByVal e As GetRacesCompletedEventArgs) Handles CharClient.GetRacesCompleted
+        ' A failed call or a reply containing "[#]" is an error message rather than XML.
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Races", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            statusToolStripLabel.Text = ""
+            racesListView.Enabled = True
+            raceDetailsGroupBox.Enabled = True
+            _loadingRaces = False
+            Return
+        End If
         racesListView.Items.Clear()
         Dim raceEnum As IEnumerable(Of XElement)
         Dim raceReader As IO.StringReader
         Dim masterElement As XElement
-        ' The service returns the list as an XML string. XElement.Load throws XmlException if the
-        ' reply is not well-formed, and there is no "[#]" check here.
+        ' The service returns the list as an XML string.
         raceReader = New IO.StringReader(e.Result)
         masterElement = XElement.Load(raceReader)
         ' Matches race elements without a namespace at any depth under the root.
@@ -64,8 +72,8 @@ Partial Public Class adminForm
     Private Sub CharClient_UpdateRaceCompleted(ByVal sender As Object, ByVal e As UpdateRaceCompletedEventArgs) Handles CharClient.UpdateRaceCompleted
         ' An empty result means success, any other text is the service's error message. The list
         ' is reloaded either way.
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Add Race Failed")
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Add Race Failed")
         End If
         newRaceButton.Enabled = True
         statusToolStripLabel.Text = ""
@@ -91,8 +99,8 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_DeleteRaceCompleted(ByVal sender As Object, ByVal e As DeleteRaceCompletedEventArgs) Handles CharClient.DeleteRaceCompleted
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Delete Race Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Delete Race Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         racesListView.Enabled = True
         raceDetailsGroupBox.Enabled = True
@@ -146,8 +154,8 @@ Partial Public Class adminForm
     Private Sub CharClient_GetSkillsCompleted(ByVal sender As Object, ByVal e As GetSkillsCompletedEventArgs) Handles CharClient.GetSkillsCompleted
         ' A reply containing "[#]" is treated as an error message rather than XML. The flag is
         ' cleared before returning so the load can be retried, while the group box stays disabled.
-        If e.Result.Contains("[#]") Then
-            MessageBox.Show(e.Result, "Failed to get Skills", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Skills", MessageBoxButtons.OK, MessageBoxIcon.Error)
             _loadingSkills = False
             Return
         End If
@@ -195,8 +203,8 @@ Partial Public Class adminForm
         ' Re-enables the buttons disabled on click, according to the current skill's validity.
         CheckValidSkill()
         statusToolStripLabel.Text = ""
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Add Skill Failed")
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Add Skill Failed")
         Else
             ' Reloads only on success. On failure the entered skill stays in the boxes for another
             ' try.
@@ -211,10 +219,10 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_UpdateSkillCompleted(ByVal sender As Object, ByVal e As UpdateSkillCompletedEventArgs) Handles CharClient.UpdateSkillCompleted
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Update Skill Failed")
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Update Skill Failed")
         End If
-        newRaceButton.Enabled = True
+        skillsGroupBox.Enabled = True
         statusToolStripLabel.Text = ""
         LoadSkills()
     End Sub
@@ -231,8 +239,8 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_DeleteSkillCompleted(ByVal sender As Object, ByVal e As DeleteSkillCompletedEventArgs) Handles CharClient.DeleteSkillCompleted
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Delete Skill Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Delete Skill Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         skillsGroupBox.Enabled = True
         LoadSkills()
@@ -291,6 +299,12 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_GetItemsCompleted(ByVal sender As Object, ByVal e As GetItemsCompletedEventArgs) Handles CharClient.GetItemsCompleted
+        ' As for skills, an error clears the flag so the load can be retried.
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Items", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            _loadingItems = False
+            Return
+        End If
         itemsListView.Items.Clear()
         Dim itemEnum As IEnumerable(Of XElement)
         Dim itemReader As IO.StringReader
@@ -323,6 +337,11 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_GetItemTypesCompleted(ByVal sender As Object, ByVal e As GetItemTypesCompletedEventArgs) Handles CharClient.GetItemTypesCompleted
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Item Types", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            _loadingItemTypes = False
+            Return
+        End If
         itemTypeComboBox.Items.Clear()
         Dim itemEnum As IEnumerable(Of XElement)
         Dim itemTypeReader As IO.StringReader
@@ -396,6 +415,7 @@ Partial Public Class adminForm
         diceForm.Dice = _currentItem.DamageDice
         diceForm.ShowDialog()
         _currentItem.DamageDice = diceForm.Dice
+        diceForm.Dispose()
         diceForm = Nothing
         RefreshItemDetails()
     End Sub
@@ -405,6 +425,7 @@ Partial Public Class adminForm
         diceForm.Dice = _currentItem.HealDice
         diceForm.ShowDialog()
         _currentItem.HealDice = diceForm.Dice
+        diceForm.Dispose()
         diceForm = Nothing
         RefreshItemDetails()
     End Sub
@@ -471,8 +492,8 @@ Partial Public Class adminForm
         ' The group is re-enabled before checking the result, so the form stays usable after a
         ' failed add. The list reloads only on success.
         itemsGroupBox.Enabled = True
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Add Item Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Add Item Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             LoadItems()
         End If
@@ -485,10 +506,12 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_UpdateItemCompleted(ByVal sender As Object, ByVal e As UpdateItemCompletedEventArgs) Handles CharClient.UpdateItemCompleted
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Add Item Failed")
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Add Item Failed")
+            itemsGroupBox.Enabled = True
+            statusToolStripLabel.Text = ""
         Else
-            ' Controls are re-enabled and the list reloaded only on success.
+            ' Controls are re-enabled on either path; the list is reloaded only on success.
             itemsGroupBox.Enabled = True
             statusToolStripLabel.Text = ""
             LoadItems()
@@ -509,10 +532,12 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_DeleteItemCompleted(ByVal sender As Object, ByVal e As DeleteItemCompletedEventArgs) Handles CharClient.DeleteItemCompleted
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Delete Item Failed")
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Delete Item Failed")
+            itemsGroupBox.Enabled = True
+            statusToolStripLabel.Text = ""
         Else
-            ' Controls are re-enabled and the list reloaded only on success.
+            ' Controls are re-enabled on either path; the list is reloaded only on success.
             itemsGroupBox.Enabled = True
             statusToolStripLabel.Text = ""
             LoadItems()
@@ -563,8 +588,8 @@ Partial Public Class adminForm
         ' Re-enabled before the error check so a failed fetch does not leave the group disabled.
         itemsGroupBox.Enabled = True
         statusToolStripLabel.Text = ""
-        If e.Result.Contains("[#]") Then
-            MessageBox.Show(e.Result, "Failed to get Item", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Item", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If
         ' Replaces the current item's fields from the returned XML before they are shown.

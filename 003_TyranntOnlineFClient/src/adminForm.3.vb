@@ -14,8 +14,8 @@ Partial Public Class adminForm
 
     Private Sub CharClient_AddRaceCompleted(ByVal sender As Object, ByVal e As TyranntOnlineCharacterService.AddRaceCompletedEventArgs) Handles CharClient.AddRaceCompleted
         ' An empty result means the add succeeded. Any other text is the service's error message.
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Add Race Failed")
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Add Race Failed")
         End If
         newRaceButton.Enabled = True
         statusToolStripLabel.Text = ""
@@ -60,8 +60,8 @@ Partial Public Class adminForm
         statusToolStripLabel.Text = ""
         raceDetailsGroupBox.Enabled = True
         ' The service marks an error reply with "[#]". Anything else is treated as race XML.
-        If e.Result.Contains("[#]") Then
-            MessageBox.Show(e.Result, "Failed to get Race", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Race", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             ' The fetched XML replaces the fields of the current race before the details are
             ' redrawn.
@@ -77,12 +77,21 @@ Partial Public Class adminForm
         Dim listViewItem As ListViewItem
         Dim listViewSubItem As String
 
+        ' A failed call or an error reply is not XML. As for skills, the flag is cleared on this
+        ' path too, or LoadRaces would ignore every later request.
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Races", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            statusToolStripLabel.Text = ""
+            racesListView.Enabled = True
+            raceDetailsGroupBox.Enabled = True
+            _loadingRaces = False
+            Exit Sub
+        End If
+
         racesListView.Items.Clear()
 
         Dim tr As System.IO.TextReader = New System.IO.StringReader(e.Result)
 
-        ' The reply is parsed without a "[#]" check, so a reply that is not well-formed XML makes
-        ' Load throw.
         Dim el As XElement = XElement.Load(tr)
 
         For Each listNode As XElement In el.Descendants(XName.Get("race"))
@@ -141,8 +150,8 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_UpdateRaceCompleted(ByVal sender As Object, ByVal e As TyranntOnlineCharacterService.UpdateRaceCompletedEventArgs) Handles CharClient.UpdateRaceCompleted
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Add Race Failed")
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Add Race Failed")
         End If
         newRaceButton.Enabled = True
         statusToolStripLabel.Text = ""
@@ -175,8 +184,8 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_DeleteRaceCompleted(ByVal sender As Object, ByVal e As TyranntOnlineCharacterService.DeleteRaceCompletedEventArgs) Handles CharClient.DeleteRaceCompleted
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Delete Race Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Delete Race Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         racesListView.Enabled = True
         raceDetailsGroupBox.Enabled = True
@@ -241,10 +250,11 @@ Partial Public Class adminForm
 
         Dim listViewItem As ListViewItem
 
-        ' An error reply is not XML, so it has to be caught here before XElement.Load sees it. The
-        ' flag is cleared on this path too, or LoadSkills would ignore every later request.
-        If e.Result.Contains("[#]") Then
-            MessageBox.Show(e.Result, "Failed to get Skills", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ' A failed call or an error reply is not XML, so it has to be caught here before
+        ' XElement.Load sees it. The flag is cleared on this path too, or LoadSkills would ignore
+        ' every later request.
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Skills", MessageBoxButtons.OK, MessageBoxIcon.Error)
             _loadingSkills = False
             EnableSkillForm(True)
             Exit Sub
@@ -311,8 +321,8 @@ Partial Public Class adminForm
     Private Sub CharClient_AddSkillCompleted(ByVal sender As Object, ByVal e As TyranntOnlineCharacterService.AddSkillCompletedEventArgs) Handles CharClient.AddSkillCompleted
         EnableSkillForm(True)
         statusToolStripLabel.Text = ""
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Add Skill Failed")
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Add Skill Failed")
 
 
         Else
@@ -329,8 +339,8 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_UpdateSkillCompleted(ByVal sender As Object, ByVal e As TyranntOnlineCharacterService.UpdateSkillCompletedEventArgs) Handles CharClient.UpdateSkillCompleted
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Update Skill Failed")
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Update Skill Failed")
         End If
 
         EnableSkillForm(True)
@@ -352,8 +362,8 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_DeleteSkillCompleted(ByVal sender As Object, ByVal e As TyranntOnlineCharacterService.DeleteSkillCompletedEventArgs) Handles CharClient.DeleteSkillCompleted
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Delete Skill Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Delete Skill Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End If
         EnableSkillForm(True)
@@ -441,6 +451,15 @@ Partial Public Class adminForm
         Dim listViewItem As ListViewItem
         Dim listViewSubItem As String
 
+        ' Same as for skills: the flag is cleared on the error path, or items never reload.
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Items", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            statusToolStripLabel.Text = ""
+            _loadingItems = False
+            EnableItemForm(True)
+            Exit Sub
+        End If
+
         itemsListView.Items.Clear()
 
         Dim tr As System.IO.TextReader = New System.IO.StringReader(e.Result)
@@ -483,6 +502,14 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_GetItemTypesCompleted(ByVal sender As Object, ByVal e As TyranntOnlineCharacterService.GetItemTypesCompletedEventArgs) Handles CharClient.GetItemTypesCompleted
+
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Item Types", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            statusToolStripLabel.Text = ""
+            _loadingItemTypes = False
+            EnableItemForm(True)
+            Exit Sub
+        End If
 
         itemTypeComboBox.Items.Clear()
 
@@ -575,6 +602,7 @@ Partial Public Class adminForm
         formDialog.Dice = _currentItem.DamageDice
         formDialog.ShowDialog()
         _currentItem.DamageDice = formDialog.Dice
+        formDialog.Dispose()
         formDialog = Nothing
         RefreshItemDetails()
     End Sub
@@ -584,6 +612,7 @@ Partial Public Class adminForm
         formDialog.Dice = _currentItem.HealDice
         formDialog.ShowDialog()
         _currentItem.HealDice = formDialog.Dice
+        formDialog.Dispose()
         formDialog = Nothing
         RefreshItemDetails()
     End Sub
@@ -657,8 +686,8 @@ Partial Public Class adminForm
     Private Sub CharClient_AddItemCompleted(ByVal sender As Object, ByVal e As TyranntOnlineCharacterService.AddItemCompletedEventArgs) Handles CharClient.AddItemCompleted
         statusToolStripLabel.Text = ""
         EnableItemForm(True)
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Add Item Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Add Item Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             LoadItems()
         End If
@@ -672,9 +701,9 @@ Partial Public Class adminForm
 
     Private Sub CharClient_UpdateItemCompleted(ByVal sender As Object, ByVal e As TyranntOnlineCharacterService.UpdateItemCompletedEventArgs) Handles CharClient.UpdateItemCompleted
         ' Both branches re-enable the form, and only success reloads the list.
-        If e.Result <> "" Then
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
             EnableItemForm(True)
-            MessageBox.Show(e.Result, "Add Item Failed")
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Add Item Failed")
         Else
             EnableItemForm(True)
             statusToolStripLabel.Text = ""
@@ -697,8 +726,8 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_DeleteItemCompleted(ByVal sender As Object, ByVal e As TyranntOnlineCharacterService.DeleteItemCompletedEventArgs) Handles CharClient.DeleteItemCompleted
-        If e.Result <> "" Then
-            MessageBox.Show(e.Result, "Delete Item Failed")
+        If e.Error IsNot Nothing OrElse e.Result <> "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Delete Item Failed")
             EnableItemForm(True)
         Else
             EnableItemForm(True)
@@ -759,8 +788,8 @@ Partial Public Class adminForm
         statusToolStripLabel.Text = ""
 
         ' Same "[#]" error marker as for races.
-        If e.Result.Contains("[#]") Then
-            MessageBox.Show(e.Result, "Failed to get Item", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Item", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             ' The form is re-enabled only once an item has loaded, and the details are redrawn
             ' from the loaded values.

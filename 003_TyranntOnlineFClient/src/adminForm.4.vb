@@ -4,11 +4,9 @@ Partial Public Class adminForm
 #Region " Class Tab "
 
     Private Sub CharClient_GetClassesCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GetClassesCompletedEventArgs) Handles CharClient.GetClassesCompleted
-        ' A result containing [#] is treated as an error message. Reading e.Result rethrows any
-        ' error the call itself raised, so only errors the service reports in its text reach this
-        ' check.
-        If e.Result.Contains("[#]") Then
-            MessageBox.Show(e.Result, "Failed to get Classes", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ' A failed call, or a result containing [#], is treated as an error message.
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Classes", MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' The flag is reset on the error path as well as at the end, so a later load can
             ' start.
             _loadingClasses = False
@@ -118,8 +116,8 @@ Partial Public Class adminForm
     Private Sub CharClient_AddClassCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.AddClassCompletedEventArgs) Handles CharClient.AddClassCompleted
         ' For add, update and delete, an empty result means success. Any other text is the
         ' service's error and is shown as it stands.
-        If Not e.Result = "" Then
-            MessageBox.Show(e.Result, "Add Class Failed")
+        If e.Error IsNot Nothing OrElse Not e.Result = "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Add Class Failed")
         End If
         statusToolStripLabel.Text = ""
         EnableClassForm(True)
@@ -134,8 +132,8 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_UpdateClassCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.UpdateClassCompletedEventArgs) Handles CharClient.UpdateClassCompleted
-        If Not e.Result = "" Then
-            MessageBox.Show(e.Result, "Update Class Failed")
+        If e.Error IsNot Nothing OrElse Not e.Result = "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Update Class Failed")
         End If
         statusToolStripLabel.Text = ""
         EnableClassForm(True)
@@ -157,8 +155,8 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_DeleteClassCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.DeleteClassCompletedEventArgs) Handles CharClient.DeleteClassCompleted
-        If Not e.Result = "" Then
-            MessageBox.Show(e.Result, "Delete Class Failed")
+        If e.Error IsNot Nothing OrElse Not e.Result = "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Delete Class Failed")
         End If
         statusToolStripLabel.Text = ""
         EnableClassForm(True)
@@ -200,8 +198,8 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_GetClassCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GetClassCompletedEventArgs) Handles CharClient.GetClassCompleted
-        If e.Result.Contains("[#]") Then
-            MessageBox.Show(e.Result, "Failed to get Class", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Class", MessageBoxButtons.OK, MessageBoxIcon.Error)
             EnableClassForm(True)
             Return
         End If
@@ -312,8 +310,8 @@ Partial Public Class adminForm
 #Region " Guilds Tab "
 
     Private Sub CharClient_GetGuildsCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GetGuildsCompletedEventArgs) Handles CharClient.GetGuildsCompleted
-        If e.Result.Contains("[#]") Then
-            MessageBox.Show(e.Result, "Failed to get Guilds", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Guilds", MessageBoxButtons.OK, MessageBoxIcon.Error)
             _loadingGuilds = False
             EnableGuildForm(True)
             Return
@@ -366,8 +364,12 @@ Partial Public Class adminForm
 
     Private Sub guildInitialClassComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles guildInitialClassComboBox.SelectedIndexChanged
         ' The combo lists class names, so the name is mapped back to its id here. The combo is
-        ' filled from the same load that fills _classValueTable.
-        _currentGuild.InitialClassID = Integer.Parse(CStr(_classValueTable(guildInitialClassComboBox.Text)))
+        ' filled from the same load that fills _classValueTable. A text with no class, such as the
+        ' empty one while the combo is refilled, leaves InitialClassID unchanged.
+        Dim classID As Integer
+        If Integer.TryParse(CStr(_classValueTable(guildInitialClassComboBox.Text)), classID) Then
+            _currentGuild.InitialClassID = classID
+        End If
         CheckValidGuild()
     End Sub
 
@@ -377,8 +379,8 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_AddGuildCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.AddGuildCompletedEventArgs) Handles CharClient.AddGuildCompleted
-        If Not e.Result = "" Then
-            MessageBox.Show(e.Result, "Add Guild Failed")
+        If e.Error IsNot Nothing OrElse Not e.Result = "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Add Guild Failed")
         End If
         statusToolStripLabel.Text = ""
         EnableGuildForm(True)
@@ -386,8 +388,8 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_GetGuildCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GetGuildCompletedEventArgs) Handles CharClient.GetGuildCompleted
-        If e.Result.Contains("[#]") Then
-            MessageBox.Show(e.Result, "Failed to get Guild", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing OrElse e.Result.Contains("[#]") Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Failed to get Guild", MessageBoxButtons.OK, MessageBoxIcon.Error)
             EnableGuildForm(True)
             Return
         End If
@@ -406,8 +408,8 @@ Partial Public Class adminForm
     End Sub
 
     Private Sub CharClient_UpdateGuildCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.UpdateGuildCompletedEventArgs) Handles CharClient.UpdateGuildCompleted
-        If Not e.Result = "" Then
-            MessageBox.Show(e.Result, "Update Guild Failed")
+        If e.Error IsNot Nothing OrElse Not e.Result = "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Update Guild Failed")
         End If
         statusToolStripLabel.Text = ""
         EnableGuildForm(True)
@@ -425,14 +427,14 @@ Partial Public Class adminForm
 
     Private Sub DeleteGuildToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteGuildToolStripMenuItem.Click
         EnableGuildForm(False)
-        ' The id comes from _currentGuild, which GetGuildCompleted fills after a row is selected,
-        ' not from the selected row's text.
-        CharClient.DeleteGuildAsync(_token, _currentGuild.ID)
+        ' The id is the selected row's text, the guild the menu names; Opening cancels the menu
+        ' when nothing is selected.
+        CharClient.DeleteGuildAsync(_token, CInt(guildsListView.SelectedItems(0).Text))
     End Sub
 
     Private Sub CharClient_DeleteGuildCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.DeleteGuildCompletedEventArgs) Handles CharClient.DeleteGuildCompleted
-        If Not e.Result = "" Then
-            MessageBox.Show(e.Result, "Delete Guild Failed")
+        If e.Error IsNot Nothing OrElse Not e.Result = "" Then
+            MessageBox.Show(If(e.Error Is Nothing, e.Result, e.Error.Message), "Delete Guild Failed")
         End If
         statusToolStripLabel.Text = ""
         EnableGuildForm(True)

@@ -25,8 +25,10 @@ Public Class mainForm
         End If
     End Sub
     Private Sub _client_LogoutCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineUserService.LogoutCompletedEventArgs) Handles _client.LogoutCompleted
-        ' An empty result means success; any other text is the server's error message.
-        If e.Result <> "" Then
+        ' An empty result means success; a failed call or any other text is an error.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Debug Information - Logout Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf e.Result <> "" Then
             MessageBox.Show(e.Result, "Debug Information - Logout Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         ' The session is cleared and the form closed even when logout failed.
@@ -44,6 +46,11 @@ Public Class mainForm
 #End Region
 #Region "Get Users"
     Private Sub _client_GetUsersCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineUserService.GetUsersCompletedEventArgs) Handles _client.GetUsersCompleted
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Get Users Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            statusToolStripLabel.Text = ""
+            Return
+        End If
         Dim r As New StringReader(e.Result)
         _usersXML = XElement.Load(r)
         ' Clears the old rows before adding new ones, so refreshing never duplicates users.
@@ -82,6 +89,13 @@ Public Class mainForm
         Dim col As New ColumnHeader
         Me.usersListView.Columns.Clear()
         Me.usersListView.Items.Clear()
+        ' An admin's rows hold id, name, alias, group and email, each in its own column.
+        If _userGroup = 1 Then
+            For Each heading As String In {"User ID", "Login Name", "Alias Name", "User Group", "Email Address"}
+                Me.usersListView.Columns.Add(heading, 100)
+            Next
+            Return
+        End If
         col = New ColumnHeader
         col.Text = "Online Users"
         col.Width = 100

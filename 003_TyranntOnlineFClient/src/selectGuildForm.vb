@@ -33,6 +33,7 @@ Public Class selectGuildForm
     End Sub
     Private Sub _client_GetGuildCompleted(ByVal sender As System.Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GetGuildCompletedEventArgs) Handles _client.GetGuildCompleted
         'Check for a fatal error
+        If e.Error IsNot Nothing Then FatalError(e.Error.Message)
         If e.Result.Contains("[#]") Then FatalError(e.Result)
         'Data is the response, now we try get the class data
         _currentGuild.LoadXML(e.Result)
@@ -44,6 +45,7 @@ Public Class selectGuildForm
 
     Private Sub _client_GetClassCompleted(ByVal sender As System.Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GetClassCompletedEventArgs) Handles _client.GetClassCompleted
         'Check for a fatal error
+        If e.Error IsNot Nothing Then FatalError(e.Error.Message)
         If e.Result.Contains("[#]") Then FatalError(e.Result)
         guildNameComboBox.Enabled = True
         'The data completed the loop
@@ -60,6 +62,7 @@ Public Class selectGuildForm
     End Sub
     Private Sub _client_GetGuildsCompleted(ByVal sender As System.Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GetGuildsCompletedEventArgs) Handles _client.GetGuildsCompleted
         'Check for a fatal error
+        If e.Error IsNot Nothing Then FatalError(e.Error.Message)
         If e.Result.Contains("[#]") Then FatalError(e.Result)
         guildNameComboBox.Items.Clear()
 
@@ -107,8 +110,11 @@ Public Class selectGuildForm
     End Sub
 
     Private Sub _client_SelectGuildCompleted(ByVal sender As System.Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.SelectGuildCompletedEventArgs) Handles _client.SelectGuildCompleted
-        'If the result has a control token.
-        If e.Result.Contains("[#]") Then
+        'If the call failed or the result has a control token, report it; Next can be tried again.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Select Guild Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            CheckValid()
+        ElseIf e.Result.Contains("[#]") Then
             'if the response starts with "failed"
             If e.Result.StartsWith("[#]failed") Then
                 'Report the failure
@@ -116,6 +122,7 @@ Public Class selectGuildForm
             Else
                 MessageBox.Show(e.Result)
             End If
+            CheckValid()
         Else
             Me.Hide()
             Dim newFCForm As New FinishCharacterForm
@@ -134,7 +141,11 @@ Public Class selectGuildForm
 
     Private Sub _client_DeleteCharacterCompleted(ByVal sender As System.Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.DeleteCharacterCompletedEventArgs) Handles _client.DeleteCharacterCompleted
         ' An empty reply means the delete succeeded. The form closes either way.
-        If e.Result <> "" Then MessageBox.Show(e.Result, "Delete Character Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Delete Character Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf e.Result <> "" Then
+            MessageBox.Show(e.Result, "Delete Character Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
         Me.Close()
     End Sub
 End Class

@@ -29,8 +29,9 @@ Public Class selectRaceForm
         Dim raceId As String
         Dim raceName As String
 
-        ' A reply containing "[#]" is an error message rather than race XML. FatalError never
-        ' returns, so the parsing below never sees it.
+        ' A failed call, or a reply containing "[#]", which is an error message rather than race
+        ' XML, is fatal. FatalError never returns, so the parsing below never sees it.
+        If e.Error IsNot Nothing Then FatalError(e.Error.Message)
         If e.Result.Contains("[#]") Then
             FatalError(e.Result)
         End If
@@ -191,9 +192,14 @@ Public Class selectRaceForm
     End Sub
 
     Private Sub _client_GetRaceCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.GetRaceCompletedEventArgs) Handles _client.GetRaceCompleted
+        If e.Error IsNot Nothing Then FatalError(e.Error.Message)
         If e.Result.Contains("[#]") Then
             FatalError(e.Result)
         End If
+
+        ' A new race offers its own portraits, so an earlier pick is dropped.
+        _char.RacePortraitName = ""
+        _portraitNumber = -1
 
         ' The character takes its race id from the loaded race, and that id is what clears the -1
         ' check in CheckValid.
@@ -202,13 +208,20 @@ Public Class selectRaceForm
         RefreshForm()
     End Sub
 
+    ''' <summary>
+    ''' Each sex has its own portraits, so a change of sex drops the portrait picked before.
+    ''' </summary>
     Private Sub femaleRadioButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles femaleRadioButton.CheckedChanged
         _char.IsMale = False
+        _char.RacePortraitName = ""
+        _portraitNumber = -1
         RefreshForm()
     End Sub
 
     Private Sub maleRadioButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles maleRadioButton.CheckedChanged
         _char.IsMale = True
+        _char.RacePortraitName = ""
+        _portraitNumber = -1
         RefreshForm()
     End Sub
 
@@ -300,7 +313,9 @@ Public Class selectRaceForm
 
     Private Sub _client_DeleteCharacterCompleted(ByVal sender As System.Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.DeleteCharacterCompletedEventArgs) Handles _client.DeleteCharacterCompleted
         ' An empty reply means the delete succeeded. The form closes either way.
-        If Not e.Result = "" Then
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Delete Character Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf Not e.Result = "" Then
             MessageBox.Show(e.Result, "Delete Character Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
@@ -316,14 +331,18 @@ Public Class selectRaceForm
 
 
     Private Sub _client_SelectRaceCompleted(ByVal sender As Object, ByVal e As TyranntOnlineFClient.TyranntOnlineCharacterService.SelectRaceCompletedEventArgs) Handles _client.SelectRaceCompleted
-        If e.Result.Contains("[#]") Then
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Select Race Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            CheckValid()
+        ElseIf e.Result.Contains("[#]") Then
             ' Replies starting with "[#]failed" get an error box. Other "[#]" replies are shown
-            ' plainly, and in both cases the form stays open.
+            ' plainly, and in both cases the form stays open and Next can be tried again.
             If e.Result.StartsWith("[#]failed") Then
                 MessageBox.Show(e.Result, "Select Race Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
                 MessageBox.Show(e.Result)
             End If
+            CheckValid()
         Else
             ' ShowDialog blocks until the guild form closes. Only then does this form close.
             Me.Hide()

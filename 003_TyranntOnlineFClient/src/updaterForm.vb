@@ -64,6 +64,7 @@ Public Class updaterForm
 
                 End While
                 fs.Close()
+                downloadStream.Close()
                 ' The file's whole Size is added only after it is fully written.
                 Worker.ReportProgress(0, CStr(currentJob.Size.ToString & Chr(254) & "Downloading " & currentJob.Filename))
 
@@ -105,6 +106,11 @@ Public Class updaterForm
     Private Sub Worker_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles Worker.RunWorkerCompleted
         ' On Cancel the whole application ends instead of only closing this form.
         If cancelled Then
+            End
+        End If
+        ' A download that threw is reported, and the client does not go on to an incomplete update.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Update Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End
         End If
         Me.Close()

@@ -23,8 +23,20 @@ Public Class AdminTests
         Dim frm As adminForm = NewAdminForm()
         Dim row = Function() Ui.Row(frm.usersListView, 1, name)
         Dim userID As String = ""
+        Dim menuFor = Function(r As ListViewItem)
+                          Ui.Select(r)
+                          frm.usersContextMenuStrip.Show(frm.usersListView, Drawing.Point.Empty)
+                          frm.usersContextMenuStrip.Close()
+                          Return frm.UserGroupToolStripMenuItem.Available
+                      End Function
         Dim steps = Ui.Run(Sub() frm.ShowDialog(),
-            Function() Ui.Select(row()) AndAlso Ui.Click(frm.AdministratorToolStripMenuItem),
+            Function()
+                If row() Is Nothing Then Return False
+                ' The admin's own row hides the group item; another row shows it again.
+                Assert.False(menuFor(Ui.Row(frm.usersListView, 1, "admin")))
+                Assert.True(menuFor(row()))
+                Return Ui.Click(frm.AdministratorToolStripMenuItem)
+            End Function,
             Function() row()?.SubItems(3).Text = "Admin" AndAlso Ui.Select(row()) AndAlso Ui.Click(frm.UserToolStripMenuItem),
             Function() row()?.SubItems(3).Text = "User" AndAlso Ui.Select(row()) AndAlso Ui.Click(frm.NewPasswordToolStripMenuItem),
             Function()
@@ -49,50 +61,57 @@ Public Class AdminTests
     <Fact>
     Public Sub RaceTabMakesChangesAndDeletesARace()
         Dim name As String = Ui.Unique("Race")
+        ' A file that is no image is left out of the image lists.
+        IO.File.WriteAllText("media/notes.txt", "not an image")
         Dim frm As adminForm = NewAdminForm()
         Dim row = Function() Ui.Row(frm.racesListView, 1, name)
-        Dim steps = Ui.Run(Sub() frm.ShowDialog(),
-            Function() OpenBuilder(frm, frm.raceTabPage),
-            Function()
-                If Not frm.racesListView.Enabled Then Return False
-                frm.unknownRaceImageRadioButton.Checked = True
-                frm.raceImagesComboBox.SelectedItem = "csd.png"
-                frm.maleRaceImageComboBox.Checked = True
-                frm.raceImagesComboBox.SelectedItem = "race.png"
-                frm.femaleRaceImageComboBox.Checked = True
-                frm.raceImagesComboBox.SelectedIndex = -1
-                frm.raceImagesComboBox.SelectedItem = "race.png"
-                For Each sex In {frm.racePortraitMailRadioButton, frm.racePortraitFemailRadioButton}
-                    sex.Checked = True
-                    Dim boxes() As PictureBox = {frm.racePortrait1PictureBox, frm.racePortrait2PictureBox, frm.racePortrait3PictureBox,
-                                                 frm.racePortrait4PictureBox, frm.racePortrait5PictureBox, frm.racePortrait6PictureBox}
-                    For i As Integer = 0 To 5
-                        Ui.Press(boxes(i))
-                        frm.racePortraitsComboBox.SelectedIndex = -1
-                        frm.racePortraitsComboBox.SelectedItem = "portrait" & (i + 1) & ".png"
+        Dim steps As Integer
+        Try
+            steps = Ui.Run(Sub() frm.ShowDialog(),
+                Function() OpenBuilder(frm, frm.raceTabPage),
+                Function()
+                    If Not frm.racesListView.Enabled Then Return False
+                    frm.unknownRaceImageRadioButton.Checked = True
+                    frm.raceImagesComboBox.SelectedItem = "csd.png"
+                    frm.maleRaceImageComboBox.Checked = True
+                    frm.raceImagesComboBox.SelectedItem = "race.png"
+                    frm.femaleRaceImageComboBox.Checked = True
+                    frm.raceImagesComboBox.SelectedIndex = -1
+                    frm.raceImagesComboBox.SelectedItem = "race.png"
+                    For Each sex In {frm.racePortraitMailRadioButton, frm.racePortraitFemailRadioButton}
+                        sex.Checked = True
+                        Dim boxes() As PictureBox = {frm.racePortrait1PictureBox, frm.racePortrait2PictureBox, frm.racePortrait3PictureBox,
+                                                     frm.racePortrait4PictureBox, frm.racePortrait5PictureBox, frm.racePortrait6PictureBox}
+                        For i As Integer = 0 To 5
+                            Ui.Press(boxes(i))
+                            frm.racePortraitsComboBox.SelectedIndex = -1
+                            frm.racePortraitsComboBox.SelectedItem = "portrait" & (i + 1) & ".png"
+                        Next
                     Next
-                Next
-                frm.raceNameTextBox.Text = name
-                frm.raceDescriptionTextBox.Text = "new"
-                frm.raceStrModNumberBox.Value = 2
-                Return frm.newRaceButton.Enabled AndAlso Ui.Click(frm.newRaceButton)
-            End Function,
-            Function() Ui.Select(row()),
-            Function()
-                If frm.raceNameTextBox.Text <> name OrElse Not frm.raceUpdateButton.Enabled Then Return False
-                frm.raceDescriptionTextBox.Text = "changed"
-                Return Ui.Click(frm.raceUpdateButton)
-            End Function,
-            Function()
-                If Not frm.racesListView.Enabled Then Return False
-                Dim race As New CharacterRace
-                race.LoadXML(Ui.Ask(Function() Server.Characters.GetRace(Server.AdminToken(), CInt(row().Text))))
-                Assert.Equal("changed", race.Description)
-                Assert.Equal(2, race.StrengthModifier)
-                Assert.Equal("portrait6.png", race.FemalePortrait(5))
-                Return Ui.Select(row()) AndAlso Ui.Click(frm.DeleteRaceToolStripMenuItem)
-            End Function,
-            Function() frm.racesListView.Enabled AndAlso row() Is Nothing AndAlso Ui.Close(frm))
+                    frm.raceNameTextBox.Text = name
+                    frm.raceDescriptionTextBox.Text = "new"
+                    frm.raceStrModNumberBox.Value = 2
+                    Return frm.newRaceButton.Enabled AndAlso Ui.Click(frm.newRaceButton)
+                End Function,
+                Function() Ui.Select(row()),
+                Function()
+                    If frm.raceNameTextBox.Text <> name OrElse Not frm.raceUpdateButton.Enabled Then Return False
+                    frm.raceDescriptionTextBox.Text = "changed"
+                    Return Ui.Click(frm.raceUpdateButton)
+                End Function,
+                Function()
+                    If Not frm.racesListView.Enabled Then Return False
+                    Dim race As New CharacterRace
+                    race.LoadXML(Ui.Ask(Function() Server.Characters.GetRace(Server.AdminToken(), CInt(row().Text))))
+                    Assert.Equal("changed", race.Description)
+                    Assert.Equal(2, race.StrengthModifier)
+                    Assert.Equal("portrait6.png", race.FemalePortrait(5))
+                    Return Ui.Select(row()) AndAlso Ui.Click(frm.DeleteRaceToolStripMenuItem)
+                End Function,
+                Function() frm.racesListView.Enabled AndAlso row() Is Nothing AndAlso Ui.Close(frm))
+        Finally
+            IO.File.Delete("media/notes.txt")
+        End Try
         Assert.Equal(6, steps)
     End Sub
 
@@ -207,7 +226,58 @@ Public Class AdminTests
                 frm.skillDescriptionTextBox.Text = "A skill"
                 Return Ui.Click(frm.newSkillButton)
             End Function,
-            Function() frm.classSkillComboBox.Items.Contains(tag & "Parry") AndAlso Ui.Close(frm))
-        Assert.Equal(9, steps)
+            Function()
+                If Not frm.classSkillComboBox.Items.Contains(tag & "Parry") Then Return False
+                ' The guild named in the menu is deleted, though another is still loaded.
+                Ui.Select(Ui.Row(frm.guildsListView, 1, tag & "Guild"))
+                Return Ui.Press(frm.DeleteGuildToolStripMenuItem)
+            End Function,
+            Function() Ui.Row(frm.guildsListView, 1, tag & "Guild") Is Nothing AndAlso guildRow() IsNot Nothing AndAlso Ui.Close(frm))
+        Assert.Equal(10, steps)
+    End Sub
+
+    <Fact>
+    Public Sub AnAdminWhoseOwnDeleteIsRefusedKeepsTheConsole()
+        Dim name As String = Ui.Unique("boss")
+        Server.Register(name)
+        Dim token As String = Server.AdminToken()
+        Dim frm As New adminForm With {.TokenString = token, .AdminUsername = name}
+        Dim userID As String = ""
+        Dim steps = Ui.Run(Sub() frm.ShowDialog(),
+            Function()
+                If Not Ui.Select(Ui.Row(frm.usersListView, 1, name)) Then Return False
+                userID = frm.usersListView.SelectedItems(0).Text
+                ' Deleted elsewhere first, so the form's delete is refused.
+                Ui.Ask(Function() New TyranntOnlineUserService.TyranntUserServiceClient().RemoveUser(token, CInt(userID)))
+                Return Ui.Click(frm.deleteUserContextMenuItem)
+            End Function,
+            Function() Ui.Answer("Delete User " & userID & " Confirmation", "Yes"),
+            Function() Ui.Answer("Delete Own User / Loggof Confirmation", "Yes"),
+            Function() Ui.Answer("RemoveUser - Error From Server [DEBUG]", "OK"),
+            Function() frm.usersListView.Enabled AndAlso frm.Visible AndAlso Ui.Close(frm))
+        Assert.Equal(5, steps)
+    End Sub
+
+    <Fact>
+    Public Sub AdminFormReportsAServerItCannotReachAndLoadsOnceItCan()
+        Dim tag As String = Ui.Unique("D")
+        WizardTests.SeedWorld(tag)
+        Dim frm As adminForm = NewAdminForm()
+        Ui.Connect(frm, False)
+        Dim users As New List(Of String) From {"Get Users Failed"}
+        Dim lists As New List(Of String) From {"Failed to get Races", "Failed to get Skills", "Failed to get Items", "Failed to get Item Types", "Failed to get Classes", "Failed to get Guilds"}
+        Dim steps = Ui.Run(Sub() frm.ShowDialog(),
+            Function() Ui.AnswerAll(users),
+            Function() OpenBuilder(frm, frm.raceTabPage),
+            Function() Ui.AnswerAll(lists),
+            Function()
+                If Not frm.racesListView.Enabled Then Return False
+                Ui.Connect(frm, True)
+                frm.mainTabControl.SelectedIndex = 0
+                Return OpenBuilder(frm, frm.raceTabPage)
+            End Function,
+            Function() Ui.Row(frm.racesListView, 1, tag & "Race") IsNot Nothing AndAlso Ui.Row(frm.itemsListView, 1, tag & "Item") IsNot Nothing AndAlso
+                       Ui.Row(frm.guildsListView, 1, tag & "Guild") IsNot Nothing AndAlso frm.itemTypeComboBox.Items.Count > 0 AndAlso Ui.Close(frm))
+        Assert.Equal(5, steps)
     End Sub
 End Class

@@ -119,6 +119,27 @@ Public Module Ui
         Return title
     End Function
 
+    ''' <summary>
+    ''' Gives every service proxy of form a new one: to the server when serverUp, else to a port where
+    ''' nothing listens, as when the server is down. The form's handlers follow the new proxies.
+    ''' </summary>
+    Public Sub Connect(ByVal form As Object, ByVal serverUp As Boolean)
+        For Each p In form.GetType.GetProperties(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If GetType(ServiceModel.ICommunicationObject).IsAssignableFrom(p.PropertyType) Then
+                p.SetValue(form, If(serverUp, Activator.CreateInstance(p.PropertyType),
+                    Activator.CreateInstance(p.PropertyType, New ServiceModel.BasicHttpBinding, New ServiceModel.EndpointAddress("http://127.0.0.1:8739/down"))))
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Answers OK to each open message box titled one of titles, and is True once all are answered.
+    ''' </summary>
+    Public Function AnswerAll(ByVal titles As List(Of String)) As Boolean
+        titles.RemoveAll(Function(t) Answer(t, "OK"))
+        Return titles.Count = 0
+    End Function
+
     Public Function Unique(ByVal prefix As String) As String
         Return prefix & Guid.NewGuid.ToString("N").Substring(0, 8)
     End Function

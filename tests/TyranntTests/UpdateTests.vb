@@ -115,4 +115,34 @@ Public Class UpdateTests
             Desktop.Stop(updater)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub AFileTheServerCannotGiveIsReportedAndTheClientIsNotStarted()
+        Dim game As String = _world.NewGame()
+        Dim work As XElement = <files><file name="gone.dat" size="3" action="download"/></files>
+        work.Save(Path.Combine(game, "updater", "workfile.xml"))
+        Dim updater As Diagnostics.Process = Desktop.Start(game, "TyranntUpdater.exe")
+        Try
+            Dim failed As String = Desktop.WaitWindow("Update Failed")
+            Assert.NotEqual("", failed)
+            Desktop.Type(failed, "Return")
+            Assert.True(updater.WaitForExit(10000))
+            Assert.Equal("", Desktop.Xdotool("search --onlyvisible --name ""Update client to 0.1.7"""))
+        Finally
+            Desktop.Stop(updater)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AClientThatCannotReachTheServerSaysSoAtTheHandshake()
+        Dim game As String = _world.NewGame()
+        Dim config As String = Path.Combine(game, "TyranntOnlineFClient.exe.config")
+        File.WriteAllText(config, File.ReadAllText(config).Replace(":8743", ":8739"))
+        Dim client As Diagnostics.Process = Desktop.Start(game, "TyranntOnlineFClient.exe")
+        Try
+            Assert.NotEqual("", Desktop.WaitWindow("Fatal Error trying to handshake with server"))
+        Finally
+            Desktop.Stop(client)
+        End Try
+    End Sub
 End Class

@@ -51,6 +51,13 @@ Public Class WizardTests
                 race.maleRadioButton.Checked = True
                 Return Ui.Click(race.racePortrait2PictureBox)
             End Function,
+            Function()
+                If Not race.nextButton.Enabled Then Return False
+                ' A change of sex drops the portrait picked for the other one.
+                race.femaleRadioButton.Checked = True
+                Assert.False(race.nextButton.Enabled)
+                Return Ui.Click(race.racePortrait2PictureBox)
+            End Function,
             Function() race.nextButton.Enabled AndAlso Ui.Click(race.nextButton),
             Function()
                 guild = Ui.Find(Of selectGuildForm)()
@@ -74,7 +81,7 @@ Public Class WizardTests
                 Assert.NotSame(placeholderIcon, finish.inv1PictureBox.Image)
                 Return Ui.Click(finish.finishButton)
             End Function)
-        Assert.Equal(8, steps)
+        Assert.Equal(9, steps)
         Dim row As XElement = XElement.Parse(Server.Characters.GetCharacters(token)).<character>.Single
         Assert.Equal(tag & "Hero", row.<name>.Value)
         Assert.Equal(tag & "Race", row.<race>.Value)
@@ -104,5 +111,36 @@ Public Class WizardTests
             End Function)
         Assert.Equal(4, steps)
         Assert.Empty(XElement.Parse(Server.Characters.GetCharacters(token)).<character>)
+    End Sub
+
+    <Fact>
+    Public Sub TheWizardReportsAServerItCannotReachAndRollCanBeTriedAgain()
+        Dim tag As String = Ui.Unique("W")
+        SeedWorld(tag)
+        Dim token As String = Server.Register(Ui.Unique("wiz")).TokenString
+        Dim characterXML As String
+        Using c = Server.Characters
+            Dim id As Integer = CInt(XElement.Parse(c.NewCharacter(token, tag & "Hero")).@id)
+            c.SelectRace(token, id, Server.IdOf(c.GetRaces(token), tag & "Race"), True, "portrait1.png")
+            characterXML = c.SelectGuild(token, id, Server.IdOf(c.GetGuilds(token), tag & "Guild"))
+        End Using
+        Dim ncf As New NewCharacterForm With {.Token = token}
+        Ui.Connect(ncf, False)
+        Assert.Equal(3, Ui.Run(Sub() ncf.ShowDialog(),
+            Function()
+                ncf.newCharactersNameTextBox.Text = tag & "Other"
+                Return Ui.Click(ncf.newCharacterStartButton)
+            End Function,
+            Function() Ui.Answer("New Character Failed", "OK"),
+            Function() Ui.Close(ncf)))
+        Dim finish As New FinishCharacterForm
+        Ui.Connect(finish, False)
+        finish.Init(token, characterXML)
+        Dim loads As New List(Of String) From {"Get Race Failed", "Get Guild Failed", "Get Class Failed", "Get Skills Failed", "Get Items Failed"}
+        Assert.Equal(4, Ui.Run(Sub() finish.ShowDialog(),
+            Function() Ui.AnswerAll(loads),
+            Function() Ui.Click(finish.rollButton),
+            Function() Ui.Answer("Generate Stats Failed", "OK"),
+            Function() finish.rollButton.Enabled AndAlso Ui.Close(finish)))
     End Sub
 End Class
