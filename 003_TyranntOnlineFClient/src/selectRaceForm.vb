@@ -76,6 +76,13 @@ Public Class selectRaceForm
 
         Dim statString As String
 
+        ' Each redraw loads the images again, so those shown before are disposed and their files
+        ' let go.
+        For Each pb As PictureBox In New PictureBox() {raceDescPictureBox, racePortrait1PictureBox, racePortrait2PictureBox, racePortrait3PictureBox, racePortrait4PictureBox, racePortrait5PictureBox, racePortrait6PictureBox}
+            If pb.Image IsNot Nothing Then pb.Image.Dispose()
+            pb.Image = Nothing
+        Next
+
         ' An empty description means no race has loaded yet, so the form is reset to the
         ' placeholder state.
         If Not _currentRace.Description = "" Then
