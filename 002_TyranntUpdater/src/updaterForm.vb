@@ -42,7 +42,7 @@ Public Class updaterForm
         totalProgressBar.Maximum = _totalSize
     End Sub
 
-    Private Sub TestWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles Worker.DoWork
+    Private Sub Worker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles Worker.DoWork
         ' Loops through each file in the jobList and launches an appropriate task to complete that action
         For Each gf As GameFile In _jobList
             If gf.Action = "download" Then
@@ -97,7 +97,7 @@ Public Class updaterForm
         Return target
     End Function
 
-    Private Sub TestWorker_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles Worker.ProgressChanged
+    Private Sub Worker_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles Worker.ProgressChanged
         ' Runs on the UI thread, so the controls can be updated here. info(0) is the byte count
         ' and info(1) is the label text.
         Dim info() As String = e.UserState.ToString.Split(Chr(254))

@@ -32,7 +32,7 @@ Public Class mainForm
             MessageBox.Show("Not Logged In", "Debug Information - Trying to log out when not logged in")
         End If
     End Sub
-    Private Sub _client_LogoutCompleted(ByVal sender As Object, ByVal e As TyranntOnlineUserService.LogoutCompletedEventArgs) Handles _userClient.LogoutCompleted
+    Private Sub _userClient_LogoutCompleted(ByVal sender As Object, ByVal e As TyranntOnlineUserService.LogoutCompletedEventArgs) Handles _userClient.LogoutCompleted
         ' A failed call or a non-empty result is an error; the session is cleared and the form
         ' closed either way.
         If e.Error IsNot Nothing Then
@@ -55,7 +55,7 @@ Public Class mainForm
         GetCharacters()
     End Sub
 
-    Private Sub _client_GetUsersCompleted(ByVal sender As Object, ByVal e As TyranntOnlineUserService.GetUsersCompletedEventArgs) Handles _userClient.GetUsersCompleted
+    Private Sub _userClient_GetUsersCompleted(ByVal sender As Object, ByVal e As TyranntOnlineUserService.GetUsersCompletedEventArgs) Handles _userClient.GetUsersCompleted
         If e.Error IsNot Nothing Then
             MessageBox.Show(e.Error.Message, "Get Users Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             statusToolStripLabel.Text = ""

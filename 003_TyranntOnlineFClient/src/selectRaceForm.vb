@@ -309,7 +309,7 @@ Public Class selectRaceForm
     End Sub
 
 
-    Private Sub cancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles canceledButton.Click
+    Private Sub canceledButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles canceledButton.Click
         ' Both buttons stay disabled while the delete is pending, so neither can start a second
         ' request.
         canceledButton.Enabled = False

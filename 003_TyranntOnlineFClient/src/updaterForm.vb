@@ -39,7 +39,7 @@ Public Class updaterForm
 
     End Sub
 
-    Private Sub TestWorker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles Worker.DoWork
+    Private Sub Worker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles Worker.DoWork
         For Each currentJob As GameFile In _jobList
             If currentJob.Action = "download" Then
                 ' Progress messages are "count" & Chr(254) & "label"; this one adds 0 and only
@@ -91,7 +91,7 @@ Public Class updaterForm
         Return target
     End Function
 
-    Private Sub TestWorker_ProgressChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles Worker.ProgressChanged
+    Private Sub Worker_ProgressChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles Worker.ProgressChanged
 
         Dim formattedString() As String = e.UserState.ToString.Split(Chr(254))
         Dim parsedNumber As Integer
