@@ -44,7 +44,7 @@ Public Class updaterForm
             If currentJob.Action = "download" Then
                 ' Progress messages are "count" & Chr(254) & "label"; this one adds 0 and only
                 ' sets the label.
-                Worker.ReportProgress(0, CStr("0" & Chr(254) & "Downloading " & currentJob.Filename))
+                Worker.ReportProgress(0, "0" & Chr(254) & "Downloading " & currentJob.Filename)
 
                 Dim targetPath As String = ResolveDownloadPath(currentJob.Filename)
                 Dim downloadStream As Stream = _client.GetFile(currentJob.Filename)
@@ -66,7 +66,7 @@ Public Class updaterForm
                 fs.Close()
                 downloadStream.Close()
                 ' The file's whole Size is added only after it is fully written.
-                Worker.ReportProgress(0, CStr(currentJob.Size.ToString & Chr(254) & "Downloading " & currentJob.Filename))
+                Worker.ReportProgress(0, currentJob.Size.ToString & Chr(254) & "Downloading " & currentJob.Filename)
 
             End If
             If (Worker.CancellationPending = True) Then
