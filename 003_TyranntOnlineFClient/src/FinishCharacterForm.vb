@@ -46,7 +46,7 @@ Public Class FinishCharacterForm
         Else
             Dim strReader As New StringReader(e.Result)
             Dim xElem As XElement = XElement.Load(strReader)
-            Dim skillName As String
+            Dim itemName As String
             Dim iconName As String
             Dim picBox As PictureBox
             Dim ptr As Integer = 0
@@ -55,7 +55,7 @@ Public Class FinishCharacterForm
             ' shown.
             For Each node As XElement In xElem.Descendants("item")
                 ' Single throws if an item has no name or icon element, or more than one.
-                skillName = (From r As XElement In node.Elements("name") Select CType(r, String)).Single
+                itemName = (From r As XElement In node.Elements("name") Select CType(r, String)).Single
                 iconName = (From r As XElement In node.Elements("icon") Select CType(r, String)).Single
                 Select Case ptr
                     Case 0

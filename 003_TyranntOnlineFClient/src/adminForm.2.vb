@@ -56,14 +56,14 @@ Partial Public Class adminForm
         Dim imagePath As String = "./media"
         Dim di As New IO.DirectoryInfo(imagePath)
 
-        Dim diar As IO.FileInfo() = di.GetFiles("*")
-        Dim dra As IO.FileInfo
-        For Each dra In diar
+        Dim imageFiles As IO.FileInfo() = di.GetFiles("*")
+        Dim imageFile As IO.FileInfo
+        For Each imageFile In imageFiles
             ' Every file in the folder is opened as an image. A file that is not a readable image,
             ' on which Image.FromFile throws OutOfMemoryException, is skipped.
             Dim newImg As Image
             Try
-                newImg = Image.FromFile(imagePath & "/" & dra.Name)
+                newImg = Image.FromFile(imagePath & "/" & imageFile.Name)
             Catch ex As OutOfMemoryException
                 Continue For
             End Try
@@ -71,13 +71,13 @@ Partial Public Class adminForm
             ' Files are sorted only by exact pixel size: 322x358 race image, 82x95 portrait, 50x50
             ' item icon, 150x250 item image. Any other size is left out of every list.
             If newImg.Width = 322 And newImg.Height = 358 Then
-                raceImagesComboBox.Items.Add(dra.Name)
+                raceImagesComboBox.Items.Add(imageFile.Name)
             ElseIf newImg.Width = 82 And newImg.Height = 95 Then
-                racePortraitsComboBox.Items.Add(dra.Name)
+                racePortraitsComboBox.Items.Add(imageFile.Name)
             ElseIf newImg.Width = 50 And newImg.Height = 50 Then
-                itemIconComboBox.Items.Add(dra.Name)
+                itemIconComboBox.Items.Add(imageFile.Name)
             ElseIf newImg.Width = 150 And newImg.Height = 250 Then
-                itemImageComboBox.Items.Add(dra.Name)
+                itemImageComboBox.Items.Add(imageFile.Name)
             End If
             ' Only the name is kept, so the image is released and its file unlocked.
             newImg.Dispose()

@@ -29,10 +29,10 @@ Partial Public Class adminForm
         ' ignored.
         If racesListView.SelectedItems.Count > 0 Then
             Dim selectedItem As ListViewItem = racesListView.SelectedItems(0)
-            Dim strclassid As String = selectedItem.Text
-            Dim classid As Integer
+            Dim strRaceId As String = selectedItem.Text
+            Dim raceId As Integer
 
-            If Not Integer.TryParse(strclassid, classid) Then
+            If Not Integer.TryParse(strRaceId, raceId) Then
                 MessageBox.Show("Race ID " & selectedItem.Text & " Is not a valid number", "Error Getting Race", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
@@ -40,7 +40,7 @@ Partial Public Class adminForm
             raceDetailsGroupBox.Enabled = False
             ' SubItems(0) is the row's own Text, the race id.
             statusToolStripLabel.Text = "Getting Race " & selectedItem.SubItems(0).Text & " ..."
-            CharClient.GetRaceAsync(_token, classid)
+            CharClient.GetRaceAsync(_token, raceId)
         End If
     End Sub
 

@@ -67,11 +67,11 @@ Public Class selectGuildForm
         guildNameComboBox.Items.Clear()
 
         Dim reader As New System.IO.StringReader(e.Result)
-        Dim xmlReader As XElement = XElement.Load(reader)
+        Dim guildsXml As XElement = XElement.Load(reader)
 
         ' Descendants matches guild elements at any depth. Each one is read for an id attribute
         ' and a name child.
-        Dim myGuilds = From guilds In xmlReader.Descendants("guild")
+        Dim myGuilds = From guilds In guildsXml.Descendants("guild")
 
         For Each guild In myGuilds
             Dim guildID As String = guild.@id
