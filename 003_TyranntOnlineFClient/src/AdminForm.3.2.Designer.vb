@@ -1,4 +1,0 @@
-Partial Class adminForm
-    Inherits System.Windows.Forms.Form
-
-End Class
